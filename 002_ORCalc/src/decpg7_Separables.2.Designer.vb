@@ -1,0 +1,52 @@
+Partial Class decpg7_Separables
+    Inherits ORCalc.MyForm
+
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents FuelDataEntry25 As CustContLib.FuelDataEntry
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents FuelDataEntry34 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry36 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry35 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry33 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry32 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry31 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry30 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry29 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry28 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry27 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry26 As CustContLib.FuelDataEntry
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Separable_25 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_36 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_34 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_35 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_33 As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Separable_32 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_31 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_30 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_29 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_28 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_27 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_26 As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+End Class

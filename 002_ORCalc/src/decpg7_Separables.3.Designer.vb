@@ -1,0 +1,51 @@
+Partial Class decpg7_Separables
+    Inherits ORCalc.MyForm
+
+    Friend WithEvents FuelDataEntry37 As CustContLib.FuelDataEntry
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents FuelDataEntry46 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry48 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry47 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry45 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry44 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry43 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry42 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry41 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry40 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry39 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry38 As CustContLib.FuelDataEntry
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Separable_37 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_48 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_46 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_47 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_45 As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Separable_44 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_43 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_42 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_41 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_40 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_39 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_38 As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents FuelDataEntry49 As CustContLib.FuelDataEntry
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class decpg7_Separables
+    Inherits MyForm
+
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents FuelDataEntry58 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry60 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry59 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry57 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry56 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry55 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry54 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry53 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry52 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry51 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry50 As CustContLib.FuelDataEntry
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Separable_49 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_58 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_60 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_59 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_57 As System.Windows.Forms.TextBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_Separable_56 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_55 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_54 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_53 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_52 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_51 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Separable_50 As System.Windows.Forms.TextBox
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_B1_SeparableArea As System.Windows.Forms.TextBox
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_B2_SeparableArea As System.Windows.Forms.TextBox
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_B3_SeparableArea As System.Windows.Forms.TextBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_B4_SeparableArea As System.Windows.Forms.TextBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_B5_SeparableArea As System.Windows.Forms.TextBox
+End Class
