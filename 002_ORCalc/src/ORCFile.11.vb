@@ -152,9 +152,9 @@ Partial Class ORCFile
          Next
 
          ' -1 is the marker for no pick, and those slots show "Not used".
-         If temp = -1 Then wrkFile.ServicesName(0) = "Not used" Else wrkFile.ServicesName(0) = FindNamefromID(temp)
-         If temp2 = -1 Then wrkFile.ServicesName(1) = "Not used" Else wrkFile.ServicesName(1) = FindNamefromID(temp2)
-         If temp3 = -1 Then wrkFile.ServicesName(2) = "Not used" Else wrkFile.ServicesName(2) = FindNamefromID(temp3)
+         If temp = -1 Then wrkFile.ServicesName(0) = "Not used" Else wrkFile.ServicesName(0) = ConversionFactors.FindNamefromID(temp)
+         If temp2 = -1 Then wrkFile.ServicesName(1) = "Not used" Else wrkFile.ServicesName(1) = ConversionFactors.FindNamefromID(temp2)
+         If temp3 = -1 Then wrkFile.ServicesName(2) = "Not used" Else wrkFile.ServicesName(2) = ConversionFactors.FindNamefromID(temp3)
 
          ' Service quantities can vary in import depending on how it is allocated
          If temp <> -1 Then
@@ -197,7 +197,7 @@ Partial Class ORCFile
    End Sub
 
    Sub AddInDatesOnLoad()
-      Dim n As Integer = FindIDfromName(MainHeatingFuel)
+      Dim n As Integer = ConversionFactors.FindIDfromName(MainHeatingFuel)
       ' This runs only when the main heating fuel has no start date. In that case both of its
       ' period dates are taken from the assessment period.
       If Not FuelStartDate(n).HasValue Then

@@ -22,16 +22,6 @@ Partial Friend Class ORCFile
 
     'added in Release 6
 
-    Private m_Benchmarks As Boolean
-    Private m_FloorAreas As Boolean
-    Private m_PastData As Boolean
-    Private m_DDCorrect As Boolean
-    Private m_OccCorrect As Boolean
-    Private m_ElecHeatValidData As Boolean
-    Private m_ElecHeat As Boolean
-    Private m_FuelConsumptionValidData As Boolean
-    Private m_FuelConsumptionExists As Boolean
-    Private m_SepConsumption As Boolean
 
 #End Region
 
@@ -363,8 +353,8 @@ Partial Friend Class ORCFile
             ' This is a day count, not a date: how far the period differs from 365 days. A 400-day
             ' period gives 35 and fails; a 340-day period gives 25 and passes. Each end must also
             ' lie within 31 days of the matching assessment date.
-            StartDate = CInt(Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365.0R, ThermalStartDate), ThermalEndDate)))
-            DateDiffMax = CInt(Max(Abs(DateDiff(DateInterval.Day, ThermalStartDate, LoadModule.ActiveFile.AssessmentStartDate)), Abs(DateDiff(DateInterval.Day, ThermalEndDate, LoadModule.ActiveFile.AssessmentEndDate))))
+            StartDate = CInt(Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365.0R, ThermalStartDate.Value), ThermalEndDate.Value)))
+            DateDiffMax = CInt(Max(Abs(DateDiff(DateInterval.Day, ThermalStartDate.Value, LoadModule.ActiveFile.AssessmentStartDate.Value)), Abs(DateDiff(DateInterval.Day, ThermalEndDate.Value, LoadModule.ActiveFile.AssessmentEndDate.Value))))
             If StartDate > EndDate Or DateDiffMax > 31 Then
                 m_ElecHeatValidData = False
             End If
@@ -411,8 +401,8 @@ Partial Friend Class ORCFile
                     EndDate = 31
                     ' Uses the same window as the thermal data. The length must be within 31 days
                     ' of a year, and both ends within 31 days of the assessment dates.
-                    StartDate = CInt(Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365.0R, FuelStartDate(I)), FuelEndDate(I))))
-                    DateDiffMax = CInt(Max(Abs(DateDiff(DateInterval.Day, FuelStartDate(I), LoadModule.ActiveFile.AssessmentStartDate)), Abs(DateDiff(DateInterval.Day, FuelEndDate(I), LoadModule.ActiveFile.AssessmentEndDate))))
+                    StartDate = CInt(Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365.0R, FuelStartDate(I).Value), FuelEndDate(I).Value)))
+                    DateDiffMax = CInt(Max(Abs(DateDiff(DateInterval.Day, FuelStartDate(I).Value, LoadModule.ActiveFile.AssessmentStartDate.Value)), Abs(DateDiff(DateInterval.Day, FuelEndDate(I).Value, LoadModule.ActiveFile.AssessmentEndDate.Value))))
                     If I = 0 Then EndDate = 31
                     If StartDate > EndDate Or DateDiffMax > 31 Then
                         m_FuelConsumptionValidData = False

@@ -16,7 +16,6 @@ Partial Friend Class ORCFile
 #End Region
 
 #Region "SelectID"
-    Public SelectID()() As String
 #End Region
 
 #Region "Advisory Report Specific Fields"
@@ -56,14 +55,6 @@ Partial Friend Class ORCFile
 
 #Region "ORC_Ckeck"
 
-    Private m_InitialInfo As Boolean
-    Private m_OSRGeneration As Boolean
-    Private m_CO2Factors As Boolean
-    Private m_ACSurvey As Boolean
-    Private m_BuildingInfo As Boolean
-    Private m_ARQuestion As Boolean
-    Private m_ARSelect As Boolean
-    Private m_ARCarbon As Boolean
 
     ''' <summary>
     ''' Checks the twelve rows of separable consumption set b (1 to 5) for the benchmark at index b

@@ -7,7 +7,6 @@ Partial Friend Class ORCFile
     ''' <summary>
     ''' This is a jagged array; each entry is a two-element pair of question code and answer code.
     ''' </summary>
-    Public SelectID()() As String
 
     Public Sub XPathXML_AR(ByRef logReply As String, ByVal n As Xml.XmlNode, ByVal nsp As Xml.XmlNamespaceManager)
         Dim nodes As Xml.XmlNodeList

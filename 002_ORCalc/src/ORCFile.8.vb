@@ -7,7 +7,6 @@ Partial Friend Class ORCFile
 
 
 
-    Public SelectID()() As String
 
 
     Private Sub DisplayCertificateXML(ByVal writer As XmlTextWriter)

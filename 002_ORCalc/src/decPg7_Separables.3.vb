@@ -4,7 +4,7 @@ Imports CustContLib
 Partial Public Class decpg7_Separables
     Inherits ORCalc.MyForm
 
-    Public Event PageNowValid As PageNowValidEventHandler
+    Public Event PageNowValid As Initial.PageNowValidEventHandler
 
     ''' <summary>
     ''' The key "SepConsumption" identifies this page to PageNowValid listeners. m_PageValid is

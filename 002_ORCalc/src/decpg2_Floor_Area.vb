@@ -81,7 +81,7 @@ Public Class decpg2_Floor_Area
         ' determines if the checkboxes should be checked for each tab.
         Dim blnCheckBox_Next As Boolean = True 'checkbox, keeping track of whether user can progress from the page. Initialised as true, but toggled to false if a problem is found.
         'runs through all the tabs. If they contain incomplete data then the checkbox_next is set to false.
-        For i = 0 To (LoadModule.ActiveFile.Benchmark_count - 1)
+        For i As Integer = 0 To (LoadModule.ActiveFile.Benchmark_count - 1)
             ' Only the first Benchmark_count pages are checked. Once UpdateData has removed the
             ' rest, these are exactly the benchmarks in use.
             If TabControl1.TabPages.Item(i).Name = "TabPage1" Then

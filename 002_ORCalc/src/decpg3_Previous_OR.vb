@@ -74,7 +74,7 @@ Public Class decpg3_Previous_OR
         If (IsNumeric(e.KeyChar) And e.KeyChar <> "-") Then
             e.Handled = IsNumeric(my_box.Text & e.KeyChar) = False
         ElseIf e.KeyChar = "-" Then
-            If (my_box.SelectionStart <> 0) Or Left(my_box.Text, 1) = "-" Then
+            If (my_box.SelectionStart <> 0) Or Strings.Left(my_box.Text, 1) = "-" Then
                 e.Handled = True
             End If
         Else

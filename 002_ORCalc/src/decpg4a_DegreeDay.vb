@@ -138,9 +138,9 @@ Partial Public Class decpg4a_DegreeDay
         ' shown on this page.
         If ActiveFile.Benchmark_count >= 1 Then
             ' The benchmark name is wrapped in single quotes in the group heading.
-            GroupBox1.Text = "'" & ActiveFile.Benchmarks.Item(0) & "' Benchmark Information"
-            TabPage1.Text = ActiveFile.Benchmarks.Item(0)
-            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks.Item(0))
+            GroupBox1.Text = "'" & ActiveFile.Benchmarks(0) & "' Benchmark Information"
+            TabPage1.Text = ActiveFile.Benchmarks(0)
+            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks(0))
             ' Values are passed as pairs: typical energy (1) with its figure (9), then
             ' good-practice energy (2) with its figure (10). The order must match Find_DD's
             ' parameters. The results are read from indexes 1 to 3 only, and each is shown in
@@ -166,9 +166,9 @@ Partial Public Class decpg4a_DegreeDay
         End If
 
         If ActiveFile.Benchmark_count >= 2 Then
-            GroupBox4.Text = "'" & ActiveFile.Benchmarks.Item(1) & "' Benchmark Information"
-            TabPage2.Text = ActiveFile.Benchmarks.Item(1)
-            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks.Item(1))
+            GroupBox4.Text = "'" & ActiveFile.Benchmarks(1) & "' Benchmark Information"
+            TabPage2.Text = ActiveFile.Benchmarks(1)
+            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks(1))
             DDValues = ActiveFile.Find_DD(BenchMarkValues(1), BenchMarkValues(9), BenchMarkValues(2), BenchMarkValues(10))
             TextBox15.Text = Format2D(BenchMarkValues(1)) & " (kWh/m²)"
             TextBox16.Text = Format2D(BenchMarkValues(2)) & " (kWh/m²)"
@@ -186,9 +186,9 @@ Partial Public Class decpg4a_DegreeDay
         End If
 
         If ActiveFile.Benchmark_count >= 3 Then
-            GroupBox6.Text = "'" & ActiveFile.Benchmarks.Item(2) & "' Benchmark Information"
-            TabPage3.Text = ActiveFile.Benchmarks.Item(2)
-            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks.Item(2))
+            GroupBox6.Text = "'" & ActiveFile.Benchmarks(2) & "' Benchmark Information"
+            TabPage3.Text = ActiveFile.Benchmarks(2)
+            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks(2))
             DDValues = ActiveFile.Find_DD(BenchMarkValues(1), BenchMarkValues(9), BenchMarkValues(2), BenchMarkValues(10))
             TextBox29.Text = Format2D(BenchMarkValues(1)) & " (kWh/m²)"
             TextBox30.Text = Format2D(BenchMarkValues(2)) & " (kWh/m²)"
@@ -206,9 +206,9 @@ Partial Public Class decpg4a_DegreeDay
         End If
 
         If ActiveFile.Benchmark_count >= 4 Then
-            GroupBox8.Text = "'" & ActiveFile.Benchmarks.Item(3) & "' Benchmark Information"
-            TabPage4.Text = ActiveFile.Benchmarks.Item(3)
-            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks.Item(3))
+            GroupBox8.Text = "'" & ActiveFile.Benchmarks(3) & "' Benchmark Information"
+            TabPage4.Text = ActiveFile.Benchmarks(3)
+            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks(3))
             DDValues = ActiveFile.Find_DD(BenchMarkValues(1), BenchMarkValues(9), BenchMarkValues(2), BenchMarkValues(10))
             TextBox43.Text = Format2D(BenchMarkValues(1)) & " (kWh/m²)"
             TextBox44.Text = Format2D(BenchMarkValues(2)) & " (kWh/m²)"
@@ -226,9 +226,9 @@ Partial Public Class decpg4a_DegreeDay
         End If
 
         If ActiveFile.Benchmark_count >= 5 Then
-            GroupBox10.Text = "'" & ActiveFile.Benchmarks.Item(4) & "' Benchmark Information"
-            TabPage5.Text = ActiveFile.Benchmarks.Item(4)
-            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks.Item(4))
+            GroupBox10.Text = "'" & ActiveFile.Benchmarks(4) & "' Benchmark Information"
+            TabPage5.Text = ActiveFile.Benchmarks(4)
+            BenchMarkValues = Find_Benchmarks(ActiveFile.Benchmarks(4))
             DDValues = ActiveFile.Find_DD(BenchMarkValues(1), BenchMarkValues(9), BenchMarkValues(2), BenchMarkValues(10))
             TextBox57.Text = Format2D(BenchMarkValues(1)) & " (kWh/m²)"
             TextBox58.Text = Format2D(BenchMarkValues(2)) & " (kWh/m²)"
