@@ -222,11 +222,7 @@ Module LoadModule
                 My.Settings.storedCIPstr = MyFD.FileName.ToString
                 My.Settings.Save()
 
-                Dim FormStore As String = ORC_MDI_Pages.CurrentForm
-                ' CurrentForm is cleared first, as in ReloadPageCIP, so that E1 is shown anew even
-                ' when it is already the current page.
-                ORC_MDI_Pages.CurrentForm = Nothing
-                ORC_MDI_Pages.MDIChangePage("E1")
+                ReloadPageCIP()
 
                 MsgBox("CIP XML located and examined successfully.", MsgBoxStyle.Information, "CIP XML")
 
@@ -378,6 +374,7 @@ Module LoadModule
         ' The title and recent-file list change only after a successful save.
         If result = True Then
             MDI.SetStatusText("Data saved")
+            ActiveFile.HasChanged = False
             MDI.UpdateMDIText(Path.GetFileNameWithoutExtension(SaveFileName))
             MDI.mrumanager.Add(SaveFileName)
         End If

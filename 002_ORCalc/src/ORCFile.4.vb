@@ -3,7 +3,11 @@ Imports ORCalc.XML_Functions
 
 Partial Friend Class ORCFile
 
-    Public Function ReadXML(ByVal filepath As String) As Boolean
+    ''' <summary>
+    ''' ReportType Dec or AR reads only the reports of that type (an import into the open file);
+    ''' Both reads every report.
+    ''' </summary>
+    Public Function ReadXML(ByVal filepath As String, Optional ByVal ReportType As Outputs.ORCType = Outputs.ORCType.Both) As Boolean
         ' The result stays True unless one of the failure paths sets it to False.
         ReadXML = True
 
@@ -53,7 +57,7 @@ Partial Friend Class ORCFile
             For i = 0 To reportnodes.Count - 1
                 node = reportnodes.Item(i)
                 ' special case requires the combi-report nodes to be treated as both AR and DEC versions rather than just 1 type
-                If reportnodes.Count = 1 AndAlso (node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "0" Or (node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "1" AndAlso node.SelectNodes("//AR-Questions", nsp).Count = 1 AndAlso node.SelectNodes("//AR-Questions", nsp)(0).HasChildNodes)) Then
+                If ReportType = Outputs.ORCType.Both AndAlso reportnodes.Count = 1 AndAlso (node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "0" Or (node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "1" AndAlso node.SelectNodes("//AR-Questions", nsp).Count = 1 AndAlso node.SelectNodes("//AR-Questions", nsp)(0).HasChildNodes)) Then
                     DECCheck = True
                     DECLoaded = True
                     XPathXML_Header(header, node, nsp, FileCalcToolName)
@@ -71,7 +75,7 @@ Partial Friend Class ORCFile
                         XPathXML_AR(header, node, nsp)
                     End If
                 Else
-                    If node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "1" Then
+                    If ReportType <> Outputs.ORCType.AR AndAlso node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "1" Then
                         DECCheck = True
                         DECLoaded = True
                         XPathXML_Header(header, node, nsp, FileCalcToolName)
@@ -85,7 +89,7 @@ Partial Friend Class ORCFile
 
                     ' lgstat carries over between iterations, so a failed DEC read in an earlier
                     ' report stops every later AR report from loading.
-                    If lgstat AndAlso node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "2" Then
+                    If lgstat AndAlso ReportType <> Outputs.ORCType.Dec AndAlso node.SelectNodes("./Report-Header/Report-Type", nsp).Item(0).InnerText = "2" Then
                         ARCheck = True
                         ARLoaded = True
                         XPathXML_Header(header, node, nsp, FileCalcToolName)

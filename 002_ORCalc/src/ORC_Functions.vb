@@ -6,6 +6,7 @@ Module ORC_Functions
         ' When False, nothing is reset and only the cursor changes.
         If ResetVarsAndForms Then
             ActiveFile = New ORCFile(SV, GV)
+            AddHandler ActiveFile.CheckMyPropertiesNow, AddressOf ORC_MDI_Pages.MenuUpdate
             For Each F As Form In MDI.MdiChildren
                 F.Close()
             Next

@@ -270,6 +270,17 @@ Namespace My
             End Set
         End Property
 
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property MRUList() As String
+            Get
+                Return CType(Me("MRUList"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("MRUList") = value
+            End Set
+        End Property
+
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("<Settings><NoConnectionBrowserSettings><NoConnectionBrowserSetting CountryCode=""EAW""><SetupURL>http://localhost/setup?id={0}&amp;tool={1}</SetupURL></NoConnectionBrowserSetting><NoConnectionBrowserSetting CountryCode=""NIR""><SetupURL>http://localhost/setup?id={0}&amp;tool={1}</SetupURL></NoConnectionBrowserSetting></NoConnectionBrowserSettings></Settings>")> _
         Public ReadOnly Property LiveSettingsXML() As String
