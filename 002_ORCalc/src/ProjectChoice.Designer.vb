@@ -117,6 +117,8 @@ Partial Class ProjectChoice
         'ImageList1
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        ' The five pictures are not part of the source: blank 16 by 16 placeholders stand in for them.
+        Me.ImageList1.Images.AddStrip(New System.Drawing.Bitmap(80, 16))
         Me.ImageList1.TransparentColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.ImageList1.Images.SetKeyName(0, "OpenDoc1.png")
         Me.ImageList1.Images.SetKeyName(1, "NewDoc1.png")

@@ -71,11 +71,45 @@ Public Class CoreTests
     End Sub
 
     <Fact>
-    Public Sub EncryptStringHidesTextAndDecryptStringGivesItBack()
-        Dim stored = EncryptString("proxy-user")
-        Assert.DoesNotContain("proxy-user", stored)
-        Assert.Equal("proxy-user", DecryptString(stored))
-        Assert.Equal("", DecryptString(""))
+    Public Sub ReadXMLReadsAReportWhoseBenchmarksAreInTheCIP()
+        Dim f = NewFile(False, False)
+        Dim orc = Path.Combine(Path.GetTempPath(), "core-tests.orc")
+        File.WriteAllText(orc, "<Reports xmlns=""http://localhost/schemas/orc/en""><Report><Report-Header><Report-Type>1</Report-Type>" &
+            "<Inspection-Date>2024-01-05</Inspection-Date><Language-Code>1</Language-Code></Report-Header><OR-Operational-Rating>" &
+            "<OR-Benchmark-Data><Main-Benchmark>General Office</Main-Benchmark><Benchmarks><Benchmark><Name>Offices</Name><Benchmark-ID>1</Benchmark-ID>" &
+            "<TUFA>1000</TUFA><Benchmark>General Office</Benchmark></Benchmark></Benchmarks></OR-Benchmark-Data><OR-Energy-Consumption>" &
+            "<Gas><Consumption>110000</Consumption><Start-Date>2023-01-01</Start-Date><End-Date>2023-12-31</End-Date><Estimate>0</Estimate></Gas>" &
+            "</OR-Energy-Consumption></OR-Operational-Rating><Display-Certificate><DEC-Status>0</DEC-Status><Technical-Information>" &
+            "<Main-Heating-Fuel>Natural Gas</Main-Heating-Fuel><Separately-Metered-Electric-Heating>1</Separately-Metered-Electric-Heating>" &
+            "</Technical-Information></Display-Certificate></Report></Reports>")
+        Assert.True(f.ReadXML(orc))
+        File.Delete(orc)
+        Assert.Equal({"GENERAL OFFICE", "GENERAL OFFICE"}, {f.MainBenchmark, f.Benchmarks(0)})
+        Assert.Equal(1000D, f.BenchmarksTUFA(0).Value)
+        Assert.Equal(110000D, f.FuelConsumption(1).Value)
+        Assert.Equal(#1/1/2023#, f.FuelStartDate(1).Value)
+        Assert.Equal(#1/5/2024#, f.InspectionDate.Value)
+        Assert.True(f.DECCheck And f.ElectricHeatingMetered)
+        Assert.True(f.CheckCIPForBenchmarksOK(False))
+        f.BenchmarksNames(0) = "Hotels"
+        Assert.False(f.CheckCIPForBenchmarksOK(False))
+    End Sub
+
+    <Fact>
+    Public Sub ProxyCredentialsAreStoredEncryptedAndReadBack()
+        Start()
+        Dim frm As New Proxy
+        frm.Show()
+        frm.rbManual.Checked = True
+        frm.tbUserName.Text = "proxy-user"
+        frm.tbPassword.Text = "pa55word"
+        frm.OK_Button.PerformClick()
+        Dim saved = Global.ORCalc.My.MySettings.Default
+        Assert.DoesNotContain("proxy-user", saved.ProxyUsername)
+        Assert.DoesNotContain("pa55word", saved.ProxyPassword)
+
+        Dim web = New SharedVar().WebCS
+        Assert.Equal({"1", "proxy-user", "pa55word"}, {CStr(web.iProxyMode), web.username, web.password})
         Assert.Equal("", DecryptString("not written by EncryptString"))
     End Sub
 End Class
