@@ -293,37 +293,46 @@ PageDone:
 
     End Sub
 
+    ''' <summary>
+    ''' The page item with this key in Eitem, E2 or E3. Mono's DropDownItems.Find(key, True) looks
+    ''' below an item only when that item has the key itself, so it misses the pages in E2 and E3.
+    ''' </summary>
+    Friend Function PageItem(ByVal key As String) As ToolStripItem
+        If MDI.Eitem.DropDownItems.ContainsKey(key) Then Return MDI.Eitem.DropDownItems(key)
+        If MDI.E2.DropDownItems.ContainsKey(key) Then Return MDI.E2.DropDownItems(key)
+        Return MDI.E3.DropDownItems(key)
+    End Function
+
     Public Sub MenuUpdate()
-        ' Find searches all levels, and indexing (0) throws when no item has the key, so every key
-        ' here must exist in the menu.
-        MDI.Eitem.DropDownItems.Find("E1", True)(0).Enabled = True
+        ' Every key here must exist in the menu, or PageItem gives Nothing and the line throws.
+        PageItem("E1").Enabled = True
         ' Every step is disabled first, then re-enabled in order below.
-        MDI.Eitem.DropDownItems.Find("E2i1", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i2", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i3", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i4a", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i4b", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i5", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i6", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i7", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i8", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i9", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i10", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i1", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i2", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i3", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i4", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = False
+        PageItem("E2i1").Enabled = False
+        PageItem("E2i2").Enabled = False
+        PageItem("E2i3").Enabled = False
+        PageItem("E2i4a").Enabled = False
+        PageItem("E2i4b").Enabled = False
+        PageItem("E2i5").Enabled = False
+        PageItem("E2i6").Enabled = False
+        PageItem("E2i7").Enabled = False
+        PageItem("E2i8").Enabled = False
+        PageItem("E2i9").Enabled = False
+        PageItem("E2i10").Enabled = False
+        PageItem("E3i1").Enabled = False
+        PageItem("E3i2").Enabled = False
+        PageItem("E3i3").Enabled = False
+        PageItem("E3i4").Enabled = False
+        PageItem("E4").Enabled = False
         ' E2 and E3 are enabled whenever their certificate type is on, regardless of progress.
         If ActiveFile.DECCheck Then
-            MDI.Eitem.DropDownItems.Find("E2", True)(0).Enabled = True
+            PageItem("E2").Enabled = True
         Else
-            MDI.Eitem.DropDownItems.Find("E2", True)(0).Enabled = False
+            PageItem("E2").Enabled = False
         End If
         If ActiveFile.ARCheck Then
-            MDI.Eitem.DropDownItems.Find("E3", True)(0).Enabled = True
+            PageItem("E3").Enabled = True
         Else
-            MDI.Eitem.DropDownItems.Find("E3", True)(0).Enabled = False
+            PageItem("E3").Enabled = False
         End If
         ' Export needs both types. Import is offered only for the type not yet present, and DEC
         ' import is offered when neither is.
@@ -347,54 +356,54 @@ PageDone:
         If ActiveFile.DECCheck Then
             ' Each Else Exit Sub stops at the first incomplete page, so every later step stays
             ' disabled.
-            If ActiveFile.p_InitialInfo Then MDI.Eitem.DropDownItems.Find("E2i1", True)(0).Enabled = True Else Exit Sub
-            If ActiveFile.p_Benchmarks Then MDI.Eitem.DropDownItems.Find("E2i2", True)(0).Enabled = True Else Exit Sub
+            If ActiveFile.p_InitialInfo Then PageItem("E2i1").Enabled = True Else Exit Sub
+            If ActiveFile.p_Benchmarks Then PageItem("E2i2").Enabled = True Else Exit Sub
             ' DECStatus 2 goes from Benchmarks straight to E2i10 once past data is done. Status 0
             ' runs every page, and any other status leaves E2i5 to E2i9 disabled.
             If ActiveFile.DECStatus <> 2 Then
-                If ActiveFile.p_FloorAreas Then MDI.Eitem.DropDownItems.Find("E2i3", True)(0).Enabled = True Else Exit Sub
-                If ActiveFile.p_PastData Then MDI.Eitem.DropDownItems.Find("E2i4a", True)(0).Enabled = True Else Exit Sub
-                If ActiveFile.p_DDCorrect Then MDI.Eitem.DropDownItems.Find("E2i4b", True)(0).Enabled = True Else Exit Sub
+                If ActiveFile.p_FloorAreas Then PageItem("E2i3").Enabled = True Else Exit Sub
+                If ActiveFile.p_PastData Then PageItem("E2i4a").Enabled = True Else Exit Sub
+                If ActiveFile.p_DDCorrect Then PageItem("E2i4b").Enabled = True Else Exit Sub
                 If ActiveFile.DECStatus = 0 Then
                     ' Only electric main heating uses page E2i5; otherwise E2i6 follows occupancy
                     ' directly.
                     If ActiveFile.MainHeatingFuel = "Electricity" Then
-                        If ActiveFile.p_OccCorrect Then MDI.Eitem.DropDownItems.Find("E2i5", True)(0).Enabled = True Else Exit Sub
-                        If ActiveFile.p_ElecHeat Then MDI.Eitem.DropDownItems.Find("E2i6", True)(0).Enabled = True Else Exit Sub
+                        If ActiveFile.p_OccCorrect Then PageItem("E2i5").Enabled = True Else Exit Sub
+                        If ActiveFile.p_ElecHeat Then PageItem("E2i6").Enabled = True Else Exit Sub
                     Else
-                        MDI.Eitem.DropDownItems.Find("E2i5", True)(0).Enabled = False
-                        If ActiveFile.p_OccCorrect Then MDI.Eitem.DropDownItems.Find("E2i6", True)(0).Enabled = True Else Exit Sub
+                        PageItem("E2i5").Enabled = False
+                        If ActiveFile.p_OccCorrect Then PageItem("E2i6").Enabled = True Else Exit Sub
                     End If
-                    If ActiveFile.p_FuelConsumptionExists Then MDI.Eitem.DropDownItems.Find("E2i7", True)(0).Enabled = True Else Exit Sub
-                    MDI.Eitem.DropDownItems.Find("E2i7", True)(0).Enabled = True
-                    If ActiveFile.p_SepConsumption Then MDI.Eitem.DropDownItems.Find("E2i8", True)(0).Enabled = True Else Exit Sub
-                    If ActiveFile.p_OSRGeneration Then MDI.Eitem.DropDownItems.Find("E2i9", True)(0).Enabled = True Else Exit Sub
-                    If ActiveFile.p_CO2Factors Then MDI.Eitem.DropDownItems.Find("E2i10", True)(0).Enabled = True Else Exit Sub
+                    If ActiveFile.p_FuelConsumptionExists Then PageItem("E2i7").Enabled = True Else Exit Sub
+                    PageItem("E2i7").Enabled = True
+                    If ActiveFile.p_SepConsumption Then PageItem("E2i8").Enabled = True Else Exit Sub
+                    If ActiveFile.p_OSRGeneration Then PageItem("E2i9").Enabled = True Else Exit Sub
+                    If ActiveFile.p_CO2Factors Then PageItem("E2i10").Enabled = True Else Exit Sub
                 Else
-                    If ActiveFile.p_OccCorrect Then MDI.Eitem.DropDownItems.Find("E2i10", True)(0).Enabled = True Else Exit Sub
+                    If ActiveFile.p_OccCorrect Then PageItem("E2i10").Enabled = True Else Exit Sub
                 End If
             Else
-                If ActiveFile.p_PastData Then MDI.Eitem.DropDownItems.Find("E2i10", True)(0).Enabled = True Else Exit Sub
+                If ActiveFile.p_PastData Then PageItem("E2i10").Enabled = True Else Exit Sub
             End If
 
             ' Reached only when every DEC step is done; the AR steps then start after the AC
             ' survey.
             If ActiveFile.ARCheck Then
-                If ActiveFile.p_ACSurvey Then MDI.Eitem.DropDownItems.Find("E3i1", True)(0).Enabled = True Else Exit Sub
-                If ActiveFile.p_BuildingInfo Then MDI.Eitem.DropDownItems.Find("E3i2", True)(0).Enabled = True Else Exit Sub
-                If ActiveFile.p_ARQuestion Then MDI.Eitem.DropDownItems.Find("E3i3", True)(0).Enabled = True Else Exit Sub
-                If ActiveFile.p_ARSelect Then MDI.Eitem.DropDownItems.Find("E3i4", True)(0).Enabled = True Else Exit Sub
-                If ActiveFile.p_ARCarbon Then MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = True Else Exit Sub
+                If ActiveFile.p_ACSurvey Then PageItem("E3i1").Enabled = True Else Exit Sub
+                If ActiveFile.p_BuildingInfo Then PageItem("E3i2").Enabled = True Else Exit Sub
+                If ActiveFile.p_ARQuestion Then PageItem("E3i3").Enabled = True Else Exit Sub
+                If ActiveFile.p_ARSelect Then PageItem("E3i4").Enabled = True Else Exit Sub
+                If ActiveFile.p_ARCarbon Then PageItem("E4").Enabled = True Else Exit Sub
             Else
                 ' Without an AR, E4 follows the AC survey.
-                If ActiveFile.p_ACSurvey Then MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = True Else Exit Sub
+                If ActiveFile.p_ACSurvey Then PageItem("E4").Enabled = True Else Exit Sub
             End If
         ElseIf Not ActiveFile.DECCheck And ActiveFile.ARCheck Then
-            If ActiveFile.p_InitialInfo Then MDI.Eitem.DropDownItems.Find("E3i1", True)(0).Enabled = True Else Exit Sub
-            If ActiveFile.p_BuildingInfo Then MDI.Eitem.DropDownItems.Find("E3i2", True)(0).Enabled = True Else Exit Sub
-            If ActiveFile.p_ARQuestion Then MDI.Eitem.DropDownItems.Find("E3i3", True)(0).Enabled = True Else Exit Sub
-            If ActiveFile.p_ARSelect Then MDI.Eitem.DropDownItems.Find("E3i4", True)(0).Enabled = True Else Exit Sub
-            If ActiveFile.p_ARCarbon Then MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = True Else Exit Sub
+            If ActiveFile.p_InitialInfo Then PageItem("E3i1").Enabled = True Else Exit Sub
+            If ActiveFile.p_BuildingInfo Then PageItem("E3i2").Enabled = True Else Exit Sub
+            If ActiveFile.p_ARQuestion Then PageItem("E3i3").Enabled = True Else Exit Sub
+            If ActiveFile.p_ARSelect Then PageItem("E3i4").Enabled = True Else Exit Sub
+            If ActiveFile.p_ARCarbon Then PageItem("E4").Enabled = True Else Exit Sub
         End If
 
     End Sub

@@ -255,7 +255,7 @@ Public Class frmMDI
         Dim info As String = "No file open"
         If ActiveFile IsNot Nothing AndAlso ActiveFile.p_Type <> 0 Then
             info = New String() {"", "DEC", "AR", "DEC and AR"}(ActiveFile.p_Type)
-            If ORC_MDI_Pages.CurrentForm <> Nothing Then info &= " | " & Eitem.DropDownItems.Find(ORC_MDI_Pages.CurrentForm, True)(0).Text
+            If ORC_MDI_Pages.CurrentForm <> Nothing Then info &= " | " & ORC_MDI_Pages.PageItem(ORC_MDI_Pages.CurrentForm).Text
         End If
         InfoBar.Text = info & " | CIP: " & Path.GetFileName(My.Settings.storedCIPstr)
     End Sub
