@@ -156,12 +156,12 @@ Partial Public Class Initial
     End Sub
 
 
-    Private Sub rbFullDec_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbFullDec_CheckedChanged(sender As Object, e As EventArgs) Handles rbFullDec.CheckedChanged
         ' The 95% checkbox can only be set for a full certificate.
         chkNinetyFivePercent.Enabled = rbFullDec.Checked
     End Sub
 
-    Private Sub rbTypeAROnly_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rbTypeAROnly_CheckedChanged(sender As Object, e As EventArgs) Handles rbTypeAROnly.CheckedChanged
         ' This reruns rating validation, because blank is valid only for a full certificate and
         ' the rule changes with the radio buttons.
         TextBox_EPC_TextChanged(Nothing, Nothing)
@@ -182,7 +182,7 @@ Partial Public Class Initial
     ''' This keeps control_count(21) in step with the rating text. Blank is valid only when
     ''' asset-rating-only is not chosen, and "-" always shows the warning.
     ''' </summary>
-    Private Sub TextBox_EPC_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox_EPC_TextChanged(sender As Object, e As EventArgs) Handles TextBox_EPC.TextChanged
         If (rbTypeAROnly.Checked And TextBox_EPC.Text = "") Or
         (TextBox_EPC.Text = "-") Then
             Label_Comment.Text = "Please enter a valid EPC rating."

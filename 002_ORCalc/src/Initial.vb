@@ -150,7 +150,7 @@ Partial Public Class Initial
     Event PageNowValid As PageNowValidEventHandler
 
     '-- Used for validation.
-    Private control_count() As Boolean
+    Private control_count(21) As Boolean
 
     '-- For shade selection
     Private CurrentYear As Integer
