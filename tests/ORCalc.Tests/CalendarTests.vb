@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports CustContLib
 
 Public Class CalendarTests
@@ -14,9 +13,10 @@ Public Class CalendarTests
             AddHandler cal.DateSelected, Sub(m, s, e, c) got.Add({m, s, e, c})
             cal.SetCalendar(mtb, #3/1/2023#, "Start")
 
-            Dim mc As MonthCalendar = cal.Controls.Find("MonthCalendar1", True)(0)
-            GetType(MonthCalendar).GetMethod("OnDateSelected", BindingFlags.NonPublic Or BindingFlags.Instance) _
-                .Invoke(mc, {New DateRangeEventArgs(#3/15/2023#, #3/15/2023#)})
+            ' The opening month's days follow the last days of February, from Monday 27th.
+            Dim day15 As Button = cal.Controls.Find("Day" & 16, True)(0)
+            Assert.Equal("15", day15.Text)
+            day15.PerformClick()
             Assert.Equal("15/03/2023", mtb.Text)
             Assert.Same(mtb, got(0)(0))
             Assert.Equal(#3/15/2023#, got(0)(1))
