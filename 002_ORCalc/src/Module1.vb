@@ -56,6 +56,24 @@ Module Module1
     End Function
 
     ''' <summary>
+    ''' The CIP's benchmark names, in CIP order.
+    ''' </summary>
+    Public Function Find_BenchmarkNames() As String()
+        Dim mydoc As XmlDocument = ActiveFile.SV.CIPXMLDoc
+        Dim nsmgr As XmlNamespaceManager = SetupNameSpaces(mydoc, "cip", "https://epbr.digital.communities.gov.uk/nondomestic/cip")
+        Return (From n As XmlNode In mydoc.SelectNodes("//cip:Benchmarks/cip:Benchmark/cip:Name", nsmgr) Select n.InnerText).ToArray
+    End Function
+
+    ''' <summary>
+    ''' The building types (options) the CIP lists under a benchmark; empty for an unknown name.
+    ''' </summary>
+    Public Function Find_Options(ByVal BenchmarkName As String) As String()
+        Dim mydoc As XmlDocument = ActiveFile.SV.CIPXMLDoc
+        Dim nsmgr As XmlNamespaceManager = SetupNameSpaces(mydoc, "cip", "https://epbr.digital.communities.gov.uk/nondomestic/cip")
+        Return (From n As XmlNode In mydoc.SelectNodes("//cip:Benchmarks/cip:Benchmark[cip:Name='" & BenchmarkName & "']/cip:Options/cip:Option", nsmgr) Select n.InnerText).ToArray
+    End Function
+
+    ''' <summary>
     ''' Only the month and year of SDate are used.
     ''' </summary>
     Public Function getDaysInMonth(ByVal SDate As Date)
