@@ -205,7 +205,8 @@ Partial Friend Class ORCFile
     ''' of the assessment start and end.
     ''' </summary>
     Private Sub Check_OSRGeneration()
-        If DataIsNothing(OSRName, OSRStartDate, OSREndDate _
+        ' The date and generation arrays always exist, so no sources shows as OSRName Nothing.
+        If OSRName Is Nothing OrElse DataIsNothing(OSRName, OSRStartDate, OSREndDate _
                          , OSRGeneration) Then
             m_OSRGeneration = True
             Exit Sub

@@ -100,7 +100,7 @@ Public Class decpg1_Benchmarks
             cb.Items.Clear()
             cb.Items.Add("")
             cb.Items.AddRange(Names)
-            cb.SelectedIndex = Math.Max(0, cb.Items.IndexOf(ActiveFile.Benchmarks(i)))
+            cb.SelectedIndex = Math.Max(0, cb.Items.IndexOf(If(ActiveFile.Benchmarks(i), "")))
             If ActiveFile.BenchmarksNames(i) IsNot Nothing Then
                 For Each BuildingType As String In ActiveFile.BenchmarksNames(i).Split(New String() {"::"}, StringSplitOptions.RemoveEmptyEntries)
                     Dim n As Integer = TypeBoxes()(i).Items.IndexOf(BuildingType)
