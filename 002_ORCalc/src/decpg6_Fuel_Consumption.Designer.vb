@@ -79,7 +79,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         'CalPopUP
         '
-        Me.CalPopUP.Location = New System.Drawing.Point(530, 10)
+        Me.CalPopUP.Location = New System.Drawing.Point(590, 45)
         Me.CalPopUP.Name = "CalPopUP"
         Me.CalPopUP.Size = New System.Drawing.Size(238, 196)
         Me.CalPopUP.TabIndex = 52
@@ -110,7 +110,7 @@ Partial Class decpg6_Fuel_Consumption
         Me.GroupBox2.ForeColor = System.Drawing.Color.Black
         Me.GroupBox2.Location = New System.Drawing.Point(10, 10)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(508, 480)
+        Me.GroupBox2.Size = New System.Drawing.Size(570, 525)
         Me.GroupBox2.TabIndex = 51
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Fuel Consumption"
@@ -119,7 +119,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         Me.Label3.AutoSize = True
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label3.Location = New System.Drawing.Point(425, 30)
+        Me.Label3.Location = New System.Drawing.Point(425, 32)
         Me.Label3.Margin = New System.Windows.Forms.Padding(3)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(62, 13)
@@ -129,7 +129,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         Me.Label16.AutoSize = True
         Me.Label16.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label16.Location = New System.Drawing.Point(340, 22)
+        Me.Label16.Location = New System.Drawing.Point(340, 24)
         Me.Label16.Margin = New System.Windows.Forms.Padding(3)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(38, 26)
@@ -139,7 +139,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         Me.Label15.AutoSize = True
         Me.Label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label15.Location = New System.Drawing.Point(233, 22)
+        Me.Label15.Location = New System.Drawing.Point(233, 24)
         Me.Label15.Margin = New System.Windows.Forms.Padding(3)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(38, 26)
@@ -149,7 +149,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         Me.Label5.AutoSize = True
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(130, 22)
+        Me.Label5.Location = New System.Drawing.Point(130, 24)
         Me.Label5.Margin = New System.Windows.Forms.Padding(3)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(83, 26)
@@ -159,7 +159,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         Me.Label13.AutoSize = True
         Me.Label13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label13.Location = New System.Drawing.Point(40, 30)
+        Me.Label13.Location = New System.Drawing.Point(40, 32)
         Me.Label13.Margin = New System.Windows.Forms.Padding(3)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(63, 13)
@@ -175,7 +175,7 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry1.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry1.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry1.Name = "FuelDataEntry1"
-        Me.FuelDataEntry1.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry1.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry1.TabIndex = 0
         Me.FuelDataEntry1.TextBoxText = ""
         '
@@ -184,12 +184,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry2.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry2.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry2.LabelText = "Natural Gas"
-        Me.FuelDataEntry2.Location = New System.Drawing.Point(15, 80)
+        Me.FuelDataEntry2.Location = New System.Drawing.Point(15, 86)
         Me.FuelDataEntry2.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry2.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry2.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry2.Name = "FuelDataEntry2"
-        Me.FuelDataEntry2.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry2.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry2.TabIndex = 1
         Me.FuelDataEntry2.TextBoxText = ""
         '
@@ -198,12 +198,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry3.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry3.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry3.LabelText = "LPG"
-        Me.FuelDataEntry3.Location = New System.Drawing.Point(15, 110)
+        Me.FuelDataEntry3.Location = New System.Drawing.Point(15, 122)
         Me.FuelDataEntry3.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry3.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry3.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry3.Name = "FuelDataEntry3"
-        Me.FuelDataEntry3.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry3.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry3.TabIndex = 2
         Me.FuelDataEntry3.TextBoxText = ""
         '
@@ -212,12 +212,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry4.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry4.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry4.LabelText = "Biogas"
-        Me.FuelDataEntry4.Location = New System.Drawing.Point(15, 140)
+        Me.FuelDataEntry4.Location = New System.Drawing.Point(15, 158)
         Me.FuelDataEntry4.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry4.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry4.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry4.Name = "FuelDataEntry4"
-        Me.FuelDataEntry4.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry4.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry4.TabIndex = 3
         Me.FuelDataEntry4.TextBoxText = ""
         '
@@ -226,12 +226,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry5.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry5.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry5.LabelText = "Oil"
-        Me.FuelDataEntry5.Location = New System.Drawing.Point(15, 170)
+        Me.FuelDataEntry5.Location = New System.Drawing.Point(15, 194)
         Me.FuelDataEntry5.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry5.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry5.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry5.Name = "FuelDataEntry5"
-        Me.FuelDataEntry5.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry5.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry5.TabIndex = 4
         Me.FuelDataEntry5.TextBoxText = ""
         '
@@ -240,12 +240,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry6.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry6.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry6.LabelText = "Coal"
-        Me.FuelDataEntry6.Location = New System.Drawing.Point(15, 200)
+        Me.FuelDataEntry6.Location = New System.Drawing.Point(15, 230)
         Me.FuelDataEntry6.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry6.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry6.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry6.Name = "FuelDataEntry6"
-        Me.FuelDataEntry6.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry6.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry6.TabIndex = 5
         Me.FuelDataEntry6.TextBoxText = ""
         '
@@ -254,12 +254,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry7.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry7.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry7.LabelText = "Anthracite"
-        Me.FuelDataEntry7.Location = New System.Drawing.Point(15, 230)
+        Me.FuelDataEntry7.Location = New System.Drawing.Point(15, 266)
         Me.FuelDataEntry7.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry7.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry7.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry7.Name = "FuelDataEntry7"
-        Me.FuelDataEntry7.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry7.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry7.TabIndex = 6
         Me.FuelDataEntry7.TextBoxText = ""
         '
@@ -268,12 +268,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry8.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry8.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry8.LabelText = "Smokeless Fuel"
-        Me.FuelDataEntry8.Location = New System.Drawing.Point(15, 260)
+        Me.FuelDataEntry8.Location = New System.Drawing.Point(15, 302)
         Me.FuelDataEntry8.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry8.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry8.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry8.Name = "FuelDataEntry8"
-        Me.FuelDataEntry8.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry8.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry8.TabIndex = 7
         Me.FuelDataEntry8.TextBoxText = ""
         '
@@ -282,12 +282,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry9.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry9.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry9.LabelText = "Biomass"
-        Me.FuelDataEntry9.Location = New System.Drawing.Point(15, 290)
+        Me.FuelDataEntry9.Location = New System.Drawing.Point(15, 338)
         Me.FuelDataEntry9.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry9.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry9.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry9.Name = "FuelDataEntry9"
-        Me.FuelDataEntry9.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry9.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry9.TabIndex = 8
         Me.FuelDataEntry9.TextBoxText = ""
         '
@@ -296,12 +296,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry10.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry10.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry10.LabelText = "Other"
-        Me.FuelDataEntry10.Location = New System.Drawing.Point(15, 320)
+        Me.FuelDataEntry10.Location = New System.Drawing.Point(15, 374)
         Me.FuelDataEntry10.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry10.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry10.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry10.Name = "FuelDataEntry10"
-        Me.FuelDataEntry10.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry10.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry10.TabIndex = 9
         Me.FuelDataEntry10.TextBoxText = ""
         '
@@ -310,12 +310,12 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry11.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry11.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry11.LabelText = "District Heating"
-        Me.FuelDataEntry11.Location = New System.Drawing.Point(15, 350)
+        Me.FuelDataEntry11.Location = New System.Drawing.Point(15, 410)
         Me.FuelDataEntry11.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry11.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry11.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry11.Name = "FuelDataEntry11"
-        Me.FuelDataEntry11.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry11.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry11.TabIndex = 10
         Me.FuelDataEntry11.TextBoxText = ""
         '
@@ -324,19 +324,19 @@ Partial Class decpg6_Fuel_Consumption
         Me.FuelDataEntry12.BackColor = System.Drawing.Color.Transparent
         Me.FuelDataEntry12.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry12.LabelText = "District Cooling"
-        Me.FuelDataEntry12.Location = New System.Drawing.Point(15, 380)
+        Me.FuelDataEntry12.Location = New System.Drawing.Point(15, 446)
         Me.FuelDataEntry12.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry12.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry12.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry12.Name = "FuelDataEntry12"
-        Me.FuelDataEntry12.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry12.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry12.TabIndex = 11
         Me.FuelDataEntry12.TextBoxText = ""
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 423)
+        Me.Label4.Location = New System.Drawing.Point(15, 495)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(88, 13)
         Me.Label4.TabIndex = 12
@@ -344,7 +344,7 @@ Partial Class decpg6_Fuel_Consumption
         '
         'TextBox_OtherName
         '
-        Me.TextBox_OtherName.Location = New System.Drawing.Point(145, 420)
+        Me.TextBox_OtherName.Location = New System.Drawing.Point(130, 492)
         Me.TextBox_OtherName.Name = "TextBox_OtherName"
         Me.TextBox_OtherName.Size = New System.Drawing.Size(200, 20)
         Me.TextBox_OtherName.TabIndex = 13
