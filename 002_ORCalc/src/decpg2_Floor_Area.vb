@@ -332,34 +332,34 @@ Public Class decpg2_Floor_Area
         ' red message. Setting the area text next recomputes the TUFA with the metric already in
         ' place.
         ComboBox1.SelectedItem = LoadModule.ActiveFile.AreaMetric(0)
-        If LoadModule.ActiveFile.BenchmarksFloorArea(0) <> Nothing Then TextBox_Area1.Text = LoadModule.ActiveFile.BenchmarksFloorArea(0)
+        If LoadModule.ActiveFile.BenchmarksFloorArea(0) IsNot Nothing Then TextBox_Area1.Text = LoadModule.ActiveFile.BenchmarksFloorArea(0)
         ' The stored TUFA is loaded after the area text, so it replaces the value AreaChanged has
         ' just computed.
-        If LoadModule.ActiveFile.BenchmarksTUFA(0) <> Nothing Then
+        If LoadModule.ActiveFile.BenchmarksTUFA(0) IsNot Nothing Then
             _BenchmarksTUFA(0) = LoadModule.ActiveFile.BenchmarksTUFA(0)
             TextBox_Tufa1.Text = CustContLib.General.Format2D(_BenchmarksTUFA(0))
         End If
         ComboBox2.SelectedItem = LoadModule.ActiveFile.AreaMetric(1)
-        If LoadModule.ActiveFile.BenchmarksFloorArea(1) <> Nothing Then TextBox_Area2.Text = LoadModule.ActiveFile.BenchmarksFloorArea(1)
-        If LoadModule.ActiveFile.BenchmarksTUFA(1) <> Nothing Then
+        If LoadModule.ActiveFile.BenchmarksFloorArea(1) IsNot Nothing Then TextBox_Area2.Text = LoadModule.ActiveFile.BenchmarksFloorArea(1)
+        If LoadModule.ActiveFile.BenchmarksTUFA(1) IsNot Nothing Then
             _BenchmarksTUFA(1) = LoadModule.ActiveFile.BenchmarksTUFA(1)
             TextBox_Tufa2.Text = CustContLib.General.Format2D(_BenchmarksTUFA(1))
         End If
         ComboBox3.SelectedItem = LoadModule.ActiveFile.AreaMetric(2)
-        If LoadModule.ActiveFile.BenchmarksFloorArea(2) <> Nothing Then TextBox_Area3.Text = LoadModule.ActiveFile.BenchmarksFloorArea(2)
-        If LoadModule.ActiveFile.BenchmarksTUFA(2) <> Nothing Then
+        If LoadModule.ActiveFile.BenchmarksFloorArea(2) IsNot Nothing Then TextBox_Area3.Text = LoadModule.ActiveFile.BenchmarksFloorArea(2)
+        If LoadModule.ActiveFile.BenchmarksTUFA(2) IsNot Nothing Then
             _BenchmarksTUFA(2) = LoadModule.ActiveFile.BenchmarksTUFA(2)
             TextBox_Tufa3.Text = CustContLib.General.Format2D(_BenchmarksTUFA(2))
         End If
         ComboBox4.SelectedItem = LoadModule.ActiveFile.AreaMetric(3)
-        If LoadModule.ActiveFile.BenchmarksFloorArea(3) <> Nothing Then TextBox_Area4.Text = LoadModule.ActiveFile.BenchmarksFloorArea(3)
-        If LoadModule.ActiveFile.BenchmarksTUFA(3) <> Nothing Then
+        If LoadModule.ActiveFile.BenchmarksFloorArea(3) IsNot Nothing Then TextBox_Area4.Text = LoadModule.ActiveFile.BenchmarksFloorArea(3)
+        If LoadModule.ActiveFile.BenchmarksTUFA(3) IsNot Nothing Then
             _BenchmarksTUFA(3) = LoadModule.ActiveFile.BenchmarksTUFA(3)
             TextBox_Tufa4.Text = CustContLib.General.Format2D(_BenchmarksTUFA(3))
         End If
         ComboBox5.SelectedItem = LoadModule.ActiveFile.AreaMetric(4)
-        If LoadModule.ActiveFile.BenchmarksFloorArea(4) <> Nothing Then TextBox_Area5.Text = LoadModule.ActiveFile.BenchmarksFloorArea(4)
-        If LoadModule.ActiveFile.BenchmarksTUFA(4) <> Nothing Then
+        If LoadModule.ActiveFile.BenchmarksFloorArea(4) IsNot Nothing Then TextBox_Area5.Text = LoadModule.ActiveFile.BenchmarksFloorArea(4)
+        If LoadModule.ActiveFile.BenchmarksTUFA(4) IsNot Nothing Then
             _BenchmarksTUFA(4) = LoadModule.ActiveFile.BenchmarksTUFA(4)
             TextBox_Tufa5.Text = CustContLib.General.Format2D(_BenchmarksTUFA(4))
         End If
@@ -377,25 +377,25 @@ Public Class decpg2_Floor_Area
         Label_Comment.Text = ""
 
         TextBox_AreaType1.Text = LoadModule.ActiveFile.UFAName(0)
-        If LoadModule.ActiveFile.UFAFloorArea(0) <> Nothing Then TextBox_UnConditionedArea_1.Text = LoadModule.ActiveFile.UFAFloorArea(0)
+        If LoadModule.ActiveFile.UFAFloorArea(0) IsNot Nothing Then TextBox_UnConditionedArea_1.Text = LoadModule.ActiveFile.UFAFloorArea(0)
         TextBox_AreaType2.Text = LoadModule.ActiveFile.UFAName(1)
-        If LoadModule.ActiveFile.UFAFloorArea(1) <> Nothing Then TextBox_UnConditionedArea_2.Text = LoadModule.ActiveFile.UFAFloorArea(1)
+        If LoadModule.ActiveFile.UFAFloorArea(1) IsNot Nothing Then TextBox_UnConditionedArea_2.Text = LoadModule.ActiveFile.UFAFloorArea(1)
         TextBox_AreaType3.Text = LoadModule.ActiveFile.UFAName(2)
-        If LoadModule.ActiveFile.UFAFloorArea(2) <> Nothing Then TextBox_UnConditionedArea_3.Text = LoadModule.ActiveFile.UFAFloorArea(2)
+        If LoadModule.ActiveFile.UFAFloorArea(2) IsNot Nothing Then TextBox_UnConditionedArea_3.Text = LoadModule.ActiveFile.UFAFloorArea(2)
         TextBox_AreaType4.Text = LoadModule.ActiveFile.UFAName(3)
-        If LoadModule.ActiveFile.UFAFloorArea(3) <> Nothing Then TextBox_UnConditionedArea_4.Text = LoadModule.ActiveFile.UFAFloorArea(3)
+        If LoadModule.ActiveFile.UFAFloorArea(3) IsNot Nothing Then TextBox_UnConditionedArea_4.Text = LoadModule.ActiveFile.UFAFloorArea(3)
         TextBox_AreaType5.Text = LoadModule.ActiveFile.UFAName(4)
-        If LoadModule.ActiveFile.UFAFloorArea(4) <> Nothing Then TextBox_UnConditionedArea_5.Text = LoadModule.ActiveFile.UFAFloorArea(4)
+        If LoadModule.ActiveFile.UFAFloorArea(4) IsNot Nothing Then TextBox_UnConditionedArea_5.Text = LoadModule.ActiveFile.UFAFloorArea(4)
         TextBox_AreaType6.Text = LoadModule.ActiveFile.UFAName(5)
-        If LoadModule.ActiveFile.UFAFloorArea(5) <> Nothing Then TextBox_UnConditionedArea_6.Text = LoadModule.ActiveFile.UFAFloorArea(5)
+        If LoadModule.ActiveFile.UFAFloorArea(5) IsNot Nothing Then TextBox_UnConditionedArea_6.Text = LoadModule.ActiveFile.UFAFloorArea(5)
         TextBox_AreaType7.Text = LoadModule.ActiveFile.UFAName(6)
-        If LoadModule.ActiveFile.UFAFloorArea(6) <> Nothing Then TextBox_UnConditionedArea_7.Text = LoadModule.ActiveFile.UFAFloorArea(6)
+        If LoadModule.ActiveFile.UFAFloorArea(6) IsNot Nothing Then TextBox_UnConditionedArea_7.Text = LoadModule.ActiveFile.UFAFloorArea(6)
         TextBox_AreaType8.Text = LoadModule.ActiveFile.UFAName(7)
-        If LoadModule.ActiveFile.UFAFloorArea(7) <> Nothing Then TextBox_UnConditionedArea_8.Text = LoadModule.ActiveFile.UFAFloorArea(7)
+        If LoadModule.ActiveFile.UFAFloorArea(7) IsNot Nothing Then TextBox_UnConditionedArea_8.Text = LoadModule.ActiveFile.UFAFloorArea(7)
         TextBox_AreaType9.Text = LoadModule.ActiveFile.UFAName(8)
-        If LoadModule.ActiveFile.UFAFloorArea(8) <> Nothing Then TextBox_UnConditionedArea_9.Text = LoadModule.ActiveFile.UFAFloorArea(8)
+        If LoadModule.ActiveFile.UFAFloorArea(8) IsNot Nothing Then TextBox_UnConditionedArea_9.Text = LoadModule.ActiveFile.UFAFloorArea(8)
         TextBox_AreaType10.Text = LoadModule.ActiveFile.UFAName(9)
-        If LoadModule.ActiveFile.UFAFloorArea(9) <> Nothing Then TextBox_UnConditionedArea_10.Text = LoadModule.ActiveFile.UFAFloorArea(9)
+        If LoadModule.ActiveFile.UFAFloorArea(9) IsNot Nothing Then TextBox_UnConditionedArea_10.Text = LoadModule.ActiveFile.UFAFloorArea(9)
     End Sub
     Public Overrides Function DataUpload(Optional ByVal IsSave As Boolean = False) As Boolean
         ' All five floor-area and TUFA slots are cleared first. A benchmark whose tab still has

@@ -62,13 +62,15 @@ Public Class decpg3_Previous_OR
 
     End Sub
     Private Sub CheckControls()
+        ' Imports are taken whole or not at all, so the page is always complete.
+        REvent(True)
     End Sub
 
     ''' <summary>
     ''' Accepts a digit only if the resulting text is still numeric. A minus sign is accepted only
     ''' at the start and only once. Control keys such as backspace always pass.
     ''' </summary>
-    Private Sub AssetRatingTextboxKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub AssetRatingTextboxKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_Previous_OR1.KeyPress, TextBox_Previous_OR2.KeyPress
         Dim my_box As TextBox = sender
         Dim charOld As Char = e.KeyChar
         If (IsNumeric(e.KeyChar) And e.KeyChar <> "-") Then

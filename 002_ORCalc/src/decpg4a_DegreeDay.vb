@@ -89,18 +89,14 @@ Partial Public Class decpg4a_DegreeDay
     Friend WithEvents Button_Next As CustContLib.StateButton
 
     Private Sub decpg4_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' LoadTabPages also handles MyBase.Load. UpdateData renames the first tab to the
-        ' benchmark's name, so after that this check only matches when that name happens to be
-        ' "Benchmark 1".
+        ' UpdateData renames the first tab to the benchmark's name, so after that this check only
+        ' matches when that name happens to be "Benchmark 1".
         If TabControl1.TabPages.Item(0).Text = "Benchmark 1" Then
             Call LoadTabPages()
         End If
     End Sub
 
-    ''' <summary>
-    ''' Both this and decpg4_Load are wired to MyBase.Load.
-    ''' </summary>
-    Public Sub LoadTabPages() Handles MyBase.Load
+    Public Sub LoadTabPages()
         Call UpdateData()
         Label11.Text = "Benchmarks given for specified building type." & vbNewLine & "Degree Day adjustments based on geographical location derived from specified building postcode."
     End Sub

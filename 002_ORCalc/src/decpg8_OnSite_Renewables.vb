@@ -94,6 +94,8 @@ Public Class decpg8_OnSite_Renewables
             AddHandler NewFDataE(FDECount).DateTextChangedEvent, AddressOf OSRDE_DateTextChanged
             AddHandler NewFDataE(FDECount).GenerationTextChangedEvent, AddressOf OSRDE_GenerationTextChanged
             AddHandler NewFDataE(FDECount).DeletedEvent, AddressOf OSRDE_DeleteButtonClicked
+            AddHandler NewFDataE(FDECount).EnergyTypeChangedEvent, AddressOf OSRDE_EnergyTypeSelected
+            AddHandler NewFDataE(FDECount).NameTextChangedEvent, AddressOf OSRDE_NameTextChanged
             FlowLayoutPanel1.Controls.Add(NewFDataE(FDECount))
 
             Label_OSR_Name.Visible = True        'labels measured OSR
