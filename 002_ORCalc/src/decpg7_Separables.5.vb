@@ -2,6 +2,49 @@ Partial Public Class decpg7_Separables
     Inherits MyForm
 
 
+    ''' <summary>
+    ''' Shows what DataUpload stores: one tab per benchmark, named after it, with Yes when a special
+    ''' area is stored (ComboBox_SelectedIndexChanged then restores the area), the area's twelve
+    ''' fuel readings and the other-fuel name. A fuel entry is enabled only for a fuel the building
+    ''' has a consumption for. skip holds back the checks while the boxes fill, and CheckControls
+    ''' then runs once.
+    ''' </summary>
+    Public Overrides Sub UpdateData()
+        Dim Tabs() As TabPage = {TabPage1, TabPage2, TabPage3, TabPage4, TabPage5}
+        Dim Combos() As ComboBox = {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5}
+        Dim SpConsumption()() As Decimal? = {ActiveFile.Sp1Consumption, ActiveFile.Sp2Consumption, ActiveFile.Sp3Consumption, ActiveFile.Sp4Consumption, ActiveFile.Sp5Consumption}
+        Dim SpStartDate()() As Date? = {ActiveFile.Sp1StartDate, ActiveFile.Sp2StartDate, ActiveFile.Sp3StartDate, ActiveFile.Sp4StartDate, ActiveFile.Sp5StartDate}
+        Dim SpEndDate()() As Date? = {ActiveFile.Sp1EndDate, ActiveFile.Sp2EndDate, ActiveFile.Sp3EndDate, ActiveFile.Sp4EndDate, ActiveFile.Sp5EndDate}
+        Dim SpEstimate()() As Integer = {ActiveFile.Sp1Estimate, ActiveFile.Sp2Estimate, ActiveFile.Sp3Estimate, ActiveFile.Sp4Estimate, ActiveFile.Sp5Estimate}
+
+        skip = True
+        ActiveFile.Bmark_Count()
+        If Not ActiveFile.OtherName Is Nothing Then Label4.Text = ActiveFile.OtherName
+        ' The unused tabs go first, since a No counts towards Next against the tabs left.
+        For b As Integer = ActiveFile.Benchmark_count To 4
+            TabControl1.TabPages.Remove(Tabs(b))
+        Next
+        For b As Integer = 0 To ActiveFile.Benchmark_count - 1
+            ' AreaTextBox and CheckControls find the benchmark by the tab's text.
+            Tabs(b).Text = ActiveFile.Benchmarks(b)
+            If ActiveFile.SpecialsFloorArea(b) IsNot Nothing Then Combos(b).SelectedItem = "Yes" Else Combos(b).SelectedItem = "No"
+            For i As Integer = 0 To 11
+                Dim FDE As CustContLib.FuelDataEntry = CType(Me.Controls.Find("FuelDataEntry" & (b * 12 + i + 1), True)(0), CustContLib.FuelDataEntry)
+                FDE.Enabled = ActiveFile.FuelConsumption(i).HasValue
+                If SpConsumption(b)(i).HasValue Then
+                    FDE.TextBoxText = SpConsumption(b)(i).Value
+                    If SpStartDate(b)(i).HasValue Then FDE.MaskedTextBox1Text = SpStartDate(b)(i).Value
+                    If SpEndDate(b)(i).HasValue Then FDE.MaskedTextBox2Text = SpEndDate(b)(i).Value
+                    FDE.ComboBox1.SelectedIndex = SpEstimate(b)(i)
+                    ' The tick enables the entry and writes its annual total through Calc_365.
+                    FDE.CheckBox1.Checked = True
+                End If
+            Next
+        Next
+        skip = False
+        CheckControls()
+    End Sub
+
 #Region " Data Upload to ActiveFile "
 
     ''' <summary>
@@ -12,13 +55,15 @@ Partial Public Class decpg7_Separables
     ''' </summary>
     Public Overrides Function DataUpload(Optional ByVal IsSave As Boolean = False) As Boolean
 
-        ' Array.Clear sets elements 0 through 4 of the named array to their default values. It
-        ' runs before the flag checks, so it applies even when no area is flagged.
-        Array.Clear(ActiveFile.Sp1Consumption, 0, 5)
-        Array.Clear(ActiveFile.Sp1StartDate, 0, 5)
-        Array.Clear(ActiveFile.Sp1EndDate, 0, 5)
-        Array.Clear(ActiveFile.Sp1Estimate, 0, 5)
-        Array.Clear(ActiveFile.Sp1Consumption, 0, 5)
+        ' Array.Clear sets every element of the Sp1 to Sp5 arrays to its default value. It runs
+        ' before the flag checks, so it applies even when no area is flagged.
+        For Each SpArray As Array In New Array() {ActiveFile.Sp1Consumption, ActiveFile.Sp1StartDate, ActiveFile.Sp1EndDate, ActiveFile.Sp1Estimate, _
+                ActiveFile.Sp2Consumption, ActiveFile.Sp2StartDate, ActiveFile.Sp2EndDate, ActiveFile.Sp2Estimate, _
+                ActiveFile.Sp3Consumption, ActiveFile.Sp3StartDate, ActiveFile.Sp3EndDate, ActiveFile.Sp3Estimate, _
+                ActiveFile.Sp4Consumption, ActiveFile.Sp4StartDate, ActiveFile.Sp4EndDate, ActiveFile.Sp4Estimate, _
+                ActiveFile.Sp5Consumption, ActiveFile.Sp5StartDate, ActiveFile.Sp5EndDate, ActiveFile.Sp5Estimate}
+            Array.Clear(SpArray, 0, SpArray.Length)
+        Next
 
         ' Flag index 0 controls area 1, which uses FuelDataEntry1 to FuelDataEntry12 and the Sp1
         ' arrays. If the flag is anything other than 1, nothing below writes area 1's readings,
@@ -251,8 +296,7 @@ Partial Public Class decpg7_Separables
         End If
 
         ' Flag index 1 controls area 2, which uses FuelDataEntry13 to FuelDataEntry24 and the Sp2
-        ' arrays. The Sp2 arrays are not reset above, so when this flag is not 1 they keep their
-        ' earlier values.
+        ' arrays. When this flag is not 1 they stay cleared.
         If ActiveFile.Benchmark_Separable(1) = 1 Then
 
             ' FuelDataEntry13 gives (13 - 1) \ 12 + 1 = area 2 and (13 - 1) Mod 12 = index 0.
