@@ -747,7 +747,7 @@ Partial Class ARCarbon
         Me.Name = "ARCarbon"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Tag = "E3i3"
+        Me.Tag = "E3i4"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.Panel7.ResumeLayout(False)
         Me.TabControl2.ResumeLayout(False)

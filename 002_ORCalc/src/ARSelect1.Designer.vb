@@ -386,7 +386,7 @@ Partial Class ARSelect1
         Me.Name = "ARSelect1"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Tag = "E3i2"
+        Me.Tag = "E3i3"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.Panel7.ResumeLayout(False)
         Me.TabControl2.ResumeLayout(False)
