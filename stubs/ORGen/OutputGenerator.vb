@@ -125,7 +125,9 @@ Public Class OutputGenerator
             If WantDEC Then
                 RaiseEvent ChangeStatus("Writing the Display Energy Certificate")
                 OutputFile1 = OutputPath(TempPath, decRRN, "DEC.pdf")
-                WriteReport(dec, "Display Energy Certificate", decRRN, DECLines).Save(OutputFile1)
+                Dim pdf As PdfText = WriteReport(dec, "Display Energy Certificate", decRRN, DECLines)
+                AddLines(pdf, dec, AssessorLines)
+                pdf.Save(OutputFile1)
                 RaiseEvent StepProgress(1)
             End If
             If WantAR Then
@@ -140,6 +142,7 @@ Public Class OutputGenerator
                         pdf.Line(Value(r, "Recommendation-Code") & "  " & Value(r, "Recommendation") & "  (CO2 impact: " & Value(r, "CO2-Impact") & ")")
                     Next
                 Next
+                AddLines(pdf, ar, AssessorLines)
                 pdf.Save(OutputFile2)
                 RaiseEvent StepProgress(1)
             End If
@@ -201,7 +204,6 @@ Public Class OutputGenerator
         pdf.Heading(title, 18)
         pdf.Line(If(RRN = "", "DRAFT - not lodged on the register", "Report reference number: " & RRN))
         AddLines(pdf, report, lines)
-        AddLines(pdf, report, AssessorLines)
         Return pdf
     End Function
 
