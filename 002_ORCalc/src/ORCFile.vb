@@ -123,8 +123,8 @@ Partial Friend Class ORCFile
     Public TotalUFA As Decimal?
     Private PreviousCO2(1), PreviousLZC(1) As Decimal?
     Public PreviousOR(1), PreviousORMM(1), PreviousORYYYY(1), PreviousORGrade(1), PreviousAssetRating As Integer?
-    Public OSRGeneration(11) As Decimal?
-    Public OSRStartDate(11), OSREndDate(11) As Date?
+    Public OSRGeneration() As Decimal?
+    Public OSRStartDate(), OSREndDate() As Date?
     ''' <summary>
     ''' Nothing until sized elsewhere; check before reading Length.
     ''' </summary>
