@@ -115,7 +115,8 @@ Partial Friend Class ORCFile
     Public Sub XPathXML_Header(ByRef logReply As String, ByVal n As XmlNode, ByVal nsp As XmlNamespaceManager, ByRef FileCalcToolName As String)
 
         Status = ChangeStr(logReply, n, nsp, "./Report-Header/Status", 0)
-        LanguageCode = ChangeInt(logReply, n, nsp, "./Report-Header/Language-Code")
+        ' A file without Language-Code keeps the language already set (English by default).
+        LanguageCode = ChangeInt(logReply, n, nsp, "./Report-Header/Language-Code").GetValueOrDefault(LanguageCode)
         CertificateNumber = ChangeStr(logReply, n, nsp, "./Report-Header/Energy-Assessor/Certificate-Number", 0)
         EAName = ChangeStr(logReply, n, nsp, "./Report-Header/Energy-Assessor/Name", 0)
         AccreditationSchemeName = ChangeStr(logReply, n, nsp, "./Report-Header/Energy-Assessor/Accreditation-Scheme-Name", 0)

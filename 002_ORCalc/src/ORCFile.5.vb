@@ -84,6 +84,12 @@ Partial Friend Class ORCFile
         ' V2.15.7 Main benchmark does not get set during WRITE PROCESS
         MainBenchmark = UCaseStr(ChangeStr(logReply, n, nsp, "./OR-Operational-Rating/OR-Benchmark-Data/Main-Benchmark", 0))
 
+        DECStatus = ChangeInt(logReply, n, nsp, "./Display-Certificate/DEC-Status")
+        ' DECStatus is nullable. When the file has no DEC-Status element, the status is inferred
+        ' from the node instead.
+        If Not DECStatus.HasValue Then 'INFER STATUS: alternative version of test for "is a default DEC" (see Module1)
+            DECStatus = CType(InferDECStatus(n), Integer?)
+        End If
         ' The index order fixes the fuel slot shared by FuelConsumption and ConversionFactors: 9
         ' is Other, 10 is DH and 11 is DC, matching the factors read after the loop.
         For i As Integer = 0 To 11
@@ -213,6 +219,7 @@ Partial Friend Class ORCFile
         AnnualEnergyUseFuelThermal = ChangeDec(logReply, n, nsp, "./Display-Certificate/DEC-Annual-Energy-Summary/Annual-Energy-Use-Fuel-Thermal", 0)
         AnnualEnergyUseFuelElectrical = ChangeDec(logReply, n, nsp, "./Display-Certificate/DEC-Annual-Energy-Summary/Annual-Energy-Use-Electrical", 0)
         RenewablesFuelThermal = ChangeDec(logReply, n, nsp, "./Display-Certificate/DEC-Annual-Energy-Summary/Renewables-Fuel-Thermal", 0)
+        RenewablesElectrical = ChangeDec(logReply, n, nsp, "./Display-Certificate/DEC-Annual-Energy-Summary/Renewables-Electrical", 0)
         TypicalThermalUse = ChangeDec(logReply, n, nsp, "./Display-Certificate/DEC-Annual-Energy-Summary/Typical-Thermal-Use", 0)
         TypicalElectricalUse = ChangeDec(logReply, n, nsp, "./Display-Certificate/DEC-Annual-Energy-Summary/Typical-Electrical-Use", 0)
 
@@ -240,12 +247,6 @@ Partial Friend Class ORCFile
             MainHeatingFuel = "Electricity"
         ElseIf MainHeatingFuel = "Smokeless Fuel (inc Coke)" Then
             MainHeatingFuel = "Smokeless Fuel"
-        End If
-        DECStatus = ChangeInt(logReply, n, nsp, "./Display-Certificate/DEC-Status")
-        ' DECStatus is nullable. When the file has no DEC-Status element, the status is inferred
-        ' from the node instead.
-        If Not DECStatus.HasValue Then 'INFER STATUS: alternative version of test for "is a default DEC" (see Module1)
-            DECStatus = CType(InferDECStatus(n), Integer?)
         End If
         ' A default DEC (status 1) is turned into a full DEC with status 0, and the consumption
         ' for the main heating fuel is cleared so that fuel carries no value.
@@ -286,10 +287,9 @@ Partial Friend Class ORCFile
         Dim UFAList As XmlNodeList = n.SelectNodes("./OR-Operational-Rating/OR-Usable-Floor-Area", nsp)
         ' Only the first OR-Usable-Floor-Area element is read.
         If UFAList.Count > 0 AndAlso UFAList.Item(0).ChildNodes IsNot Nothing Then
-            ' Counting from 1 to ChildNodes.Count - 1 leaves out one child, taken to be Total-UFA.
-            ' With UFA-1, UFA-2, UFA-3 and Total-UFA there are 4 children, and UFA-1 to UFA-3 go
-            ' into slots 0 to 2.
-            For iu As Integer = 1 To UFAList.Item(0).ChildNodes.Count - 1
+            ' UFA-1 to UFA-10 go into slots 0 to 9 by their number. The writer leaves out empty
+            ' rows, so some numbers may be missing; their slots stay empty.
+            For iu As Integer = 1 To UFAName.Length
                 UFAName(iu - 1) = ChangeStr(logReply, n, nsp, "./OR-Operational-Rating/OR-Usable-Floor-Area/UFA-" & iu & "/Name", 0)
                 UFAFloorArea(iu - 1) = ChangeDec(logReply, n, nsp, "./OR-Operational-Rating/OR-Usable-Floor-Area/UFA-" & iu & "/Floor-Area", 0)
             Next iu

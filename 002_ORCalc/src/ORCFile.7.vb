@@ -157,6 +157,7 @@ Partial Friend Class ORCFile
             ' Fuel elements appear in the output in index order, from Electricity through DC.
             WriteEnergyData(writer, i, thisFuel, MHF)
         Next
+        If OtherName IsNot Nothing Then writer.WriteElementString("Other-Name", OtherName)
 
         ' DECStatus 2, or DECStatus Nothing, leaves out the thermal data, the special energy total
         ' and the conversion factors from this section.

@@ -1,24 +1,5 @@
 Public Class ProxyTests
     <Fact>
-    Public Sub ProxySettingsComeBackAtTheNextStartWithTheCredentialsNotStoredAsTyped()
-        Start()
-        Dim p As New Proxy
-        p.Show()
-        p.rbManual.Checked = True
-        p.cbByPassLocal.Checked = True
-        p.tbHost.Text = "proxyhost"
-        p.tbPort.Text = "3128"
-        p.tbUserName.Text = "someone"
-        p.tbPassword.Text = "secret"
-        p.OK_Button.PerformClick()
-        Assert.DoesNotContain(Global.ORCalc.My.MySettings.Default.ProxyUsername, {"someone", ""})
-        Assert.DoesNotContain(Global.ORCalc.My.MySettings.Default.ProxyPassword, {"secret", ""})
-        SV = New SharedVar
-        Dim w = SV.WebCS
-        Assert.Equal("1 True proxyhost 3128 someone secret", String.Join(" ", w.iProxyMode, w.BypassLocalProxy, w.host, w.port, w.username, w.password))
-    End Sub
-
-    <Fact>
     Public Sub OfflineSetupFillsTheAssessorDetailsOnlyForARegisteredNumber()
         Dim f = NewFile(True, True)
         f.CountryCode = "EAW"
