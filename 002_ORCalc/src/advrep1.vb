@@ -43,7 +43,7 @@ Public Class advrep1
                 .Name = Question.SelectSingleNode("ID").InnerText
                 .Size = New Size(290, 21)
                 For Each Answer As Xml.XmlNode In Question.SelectNodes("Answer")
-                    .Items.Add(New cValue With {.Value = Answer.SelectSingleNode("ID").InnerText})
+                    .Items.Add(New cValue(Answer.SelectSingleNode("Text").InnerText, Answer.SelectSingleNode("ID").InnerText))
                 Next
             End With
             AddHandler ComboBoxAnswer.SelectedIndexChanged, AddressOf Answer_Changed
