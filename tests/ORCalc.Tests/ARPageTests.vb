@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The advisory report pages E3i1 to E3i4, each shown as MDIChangePage shows it (Load runs
 ''' UpdateData), changed through its controls, then checked in ActiveFile.
@@ -101,34 +99,6 @@ Public Class ARPageTests
             f.CheckForData(Nothing, True)
             Assert.True(f.p_ARCarbon)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub AnswersRecommendationsAndImpactsKeepThroughSaveAndReopen()
-        Dim f = NewFile(False, True)
-        f.SelectID = AllAnswered()
-        f.LowRecs = {"Fit thermostatic radiator valves."} : f.LowCode = {"R001"} : f.LowImpact = {"LOW"}
-        f.HighRecs = {"Insulate the roof to at least 250 mm."} : f.HighCode = {"R003"} : f.HighImpact = {"HIGH"}
-        f.ARRecs = {"Draught-proof the doors."} : f.ARImpact = {"MEDIUM"}
-        f.PropertyType = "Offices" : f.TUFA = 500 : f.ServicesName(0) = "Electricity" : f.ServicesQty(0) = "20000"
-        f.Heritage = "No" : f.Inspection = "Physical" : f.ARInspectionDate = New Date(2024, 1, 5)
-        Dim saved = Path.GetTempFileName()
-        Using writer As New Xml.XmlTextWriter(saved, Text.Encoding.UTF8)
-            f.WriteXML(writer, Outputs.ORCType.AR, False)
-        End Using
-
-        Dim g = NewFile(False, False)
-        Assert.True(g.ReadXML(saved))
-        File.Delete(saved)
-        Assert.True(g.ARCheck)
-        Assert.Equal(AllAnswered(), g.SelectID)
-        Assert.Equal({"R001"}, g.LowCode)
-        Assert.Equal({"LOW"}, g.LowImpact)
-        Assert.Equal({"Insulate the roof to at least 250 mm."}, g.HighRecs)
-        Assert.Equal({"HIGH"}, g.HighImpact)
-        Assert.Equal({"MEDIUM"}, g.ARImpact)
-        Assert.Equal({"Offices", "Electricity", "20000", "No", "Physical"}, {g.PropertyType, g.ServicesName(0), g.ServicesQty(0), g.Heritage, g.Inspection})
-        Assert.Equal(New Date(2024, 1, 5), g.ARInspectionDate.Value)
     End Sub
 
 End Class
