@@ -176,14 +176,20 @@ Module LoadModule
             'need to check if XML file is compliant (the location of the CIP is defined in different locations so need to check these 
             '(Date,NCB class, location, benchmarks and Org)
             SV.RemoveCIP()
-            CheckDoc = SV.CIPXMLDoc
-            Dim mynamespace As String
+            Dim mynamespace As String = Nothing
 
             ' GetNamespaceOfPrefix(String.Empty) gives the root element's default namespace, or an
             ' empty string when it has none; a file in the older namespace is rejected before any
-            ' node checks run.
-            mynamespace = CheckDoc.DocumentElement.GetNamespaceOfPrefix(String.Empty)
-            If mynamespace.Trim.ToLower() = "http://www.landmark.co.uk/solutions/registers/nondomestic/cip" Then
+            ' node checks run, and a file that is not XML leaves it Nothing.
+            Try
+                CheckDoc = SV.CIPXMLDoc
+                mynamespace = CheckDoc.DocumentElement.GetNamespaceOfPrefix(String.Empty)
+            Catch ex As Exception
+            End Try
+            If mynamespace Is Nothing Then
+                ValCheck = False
+                ValCheckStr = "An error was detected reading the CIP file.  It is not an XML file."
+            ElseIf mynamespace.Trim.ToLower() = "http://www.landmark.co.uk/solutions/registers/nondomestic/cip" Then
                 'Check for old schema date that caused problems in migration of schemas; and reject
                 ValCheck = False
                 ValCheckStr = "An error was detected reading the CIP file.  It uses an old format and must be replaced with a more recent version."

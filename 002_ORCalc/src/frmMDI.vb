@@ -58,6 +58,7 @@ Public Class frmMDI
         If Not AskToSave() Then Exit Sub
         NewDEC(True)
         UpdateMDIText("")
+        UpdateInfoBar()
         ShowProjectChoice()
     End Sub
 
