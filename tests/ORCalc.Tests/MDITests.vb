@@ -1,6 +1,13 @@
 Imports System.IO
 
 Public Class MDITests
+    Implements IDisposable
+
+    ''' <summary>Closes the pages these tests open, so the next test starts with none.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        NewDEC(True)
+        ORC_MDI_Pages.CurrentForm = Nothing
+    End Sub
 
     ''' <summary>A .orc file holding a DEC report and an AR report, in a temporary folder.</summary>
     Private Shared Function BothReportsFile() As String
