@@ -288,7 +288,7 @@ Public Class frmMDI
 #End Region
 
     ''' <summary>
-    ''' A fingerprint of the values of every control on the page on screen. With no page open it is
+    ''' A fingerprint of the values of the controls on the page on screen. With no page open it is
     ''' the last baseline (GV.PrevCtrl), as nothing on screen can have changed.
     ''' </summary>
     Public Function ChkCtrlHash() As String
@@ -300,7 +300,8 @@ Public Class frmMDI
 
     Private Sub AddControlValues(ByVal parent As Control, ByVal values As System.Text.StringBuilder)
         For Each c As Control In parent.Controls
-            values.Append(c.Text).Append(vbNullChar)
+            ' Labels only show values, and their text changes with the page's own messages.
+            If Not TypeOf c Is Label Then values.Append(c.Text).Append(vbNullChar)
             If TypeOf c Is CheckBox Then values.Append(CType(c, CheckBox).Checked)
             If TypeOf c Is RadioButton Then values.Append(CType(c, RadioButton).Checked)
             If TypeOf c Is ListBox Then
