@@ -344,6 +344,8 @@ Partial Friend Class ORCFile
                 If Not Main_Heating_Fuel_Year_Energy(CStr(FuelConsumption(0)), CStr(FuelStartDate(0)), CStr(FuelEndDate(0)), AssessmentStartDate, AssessmentEndDate) >=
                     Main_Heating_Fuel_Year_Energy(CStr(ThermalConsumption), CStr(ThermalStartDate), CStr(ThermalEndDate), AssessmentStartDate, AssessmentEndDate) Then m_ElecHeat = False
             End If
+            ' Without the thermal dates (page E2i5 not yet filled) there is no period to check.
+            If Not DataNotNothing(ThermalStartDate, ThermalEndDate) Then Exit Sub
 
             Dim EndDate As Integer
             Dim StartDate As Integer
