@@ -1,0 +1,145 @@
+Imports System.IO
+
+''' <summary>
+''' The DEC pages E2i2 to E2i9 that the first commit had: each is shown (Load runs UpdateData from
+''' ActiveFile), changed through its controls, uploaded, saved and reopened, and shown again.
+''' </summary>
+Public Class DECPagesExistingTests
+    Implements IDisposable
+
+    ''' <summary>
+    ''' The main window is closed after each test, so none of its controls is left for the
+    ''' finalizer when the test domain unloads (Mono's X11 driver fails there); Start makes a new one.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MDI.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A DEC file filled as pages E1 and E2i1 leave it: one office benchmark in London, gas heated,
+    ''' assessed over the year from 1 April 2023, with a year of electricity and gas.
+    ''' </summary>
+    Private Shared Function DecFile(Optional ByVal mhf As String = "Natural Gas") As ORCFile
+        Dim f = NewFile(True, False)
+        RemoveHandler f.CheckMyPropertiesNow, AddressOf MenuUpdate ' TEMP: Mono's Find does not search submenus
+        With f
+            .Address(5) = "SW1A 1AA" : .MainHeatingFuel = mhf
+            .MainBenchmark = "GENERAL OFFICE" : .Benchmarks(0) = "GENERAL OFFICE" : .BenchmarksNames(0) = "Offices"
+            .AssessmentStartDate = #4/1/2023# : .AssessmentEndDate = #3/31/2024# : .NominatedDate(0) = #4/1/2024#
+            For Each i In {0, 1}
+                .FuelConsumption(i) = 50000 : .FuelStartDate(i) = #4/1/2023# : .FuelEndDate(i) = #3/31/2024#
+            Next
+        End With
+        Return f
+    End Function
+
+    ''' <summary>The page made and shown as MDIChangePage shows it.</summary>
+    Private Shared Function Shown(Of T As {MyForm, New})() As T
+        GV.LoadNow = 1
+        Dim page As New T
+        page.Show()
+        GV.LoadNow = 0
+        Return page
+    End Function
+
+    ''' <summary>ActiveFile saved as the program saves it and read back as LoadORC reads it.</summary>
+    Private Shared Function Reopened() As ORCFile
+        Dim file = Path.GetTempFileName()
+        Dim w As New XmlTextWriter(file, Text.Encoding.UTF8)
+        ActiveFile.WriteXML(w, Outputs.ORCType.Dec, False)
+        w.Close()
+        ActiveFile = New ORCFile(SV, GV)
+        Assert.True(ActiveFile.ReadXML(file))
+        IO.File.Delete(file)
+        Return ActiveFile
+    End Function
+
+    <Fact>
+    Public Sub FloorAreaPageShowsAreasAndSavesTheTUFA()
+        Dim f = DecFile()
+        f.AreaMetric(0) = "Gross internal floor area" : f.BenchmarksFloorArea(0) = 500 : f.BenchmarksTUFA(0) = 500
+        Using page = Shown(Of decpg2_Floor_Area)()
+            Assert.Equal("500", page.TextBox_Area1.Text)
+            Assert.Equal(1, page.TabControl1.TabPages.IndexOf(page.TabPage6))
+            page.TextBox_Area1.Text = "1200"
+            page.TextBox_AreaType1.Text = "Plant room"
+            page.TextBox_UnConditionedArea_1.Text = "30"
+            Assert.Equal("1,200.00", page.TextBox_OveralTUFA.Text)
+            page.DataUpload()
+        End Using
+        Assert.Equal(1200D, f.TUFA)
+        ' Over 1000 m² a DEC is valid for a year, to the day before.
+        Assert.Equal(#3/31/2025#, f.ValidUntil.Value)
+        f = Reopened()
+        f.CheckForData(Nothing, True)
+        Assert.True(f.p_FloorAreas)
+        Using page = Shown(Of decpg2_Floor_Area)()
+            Assert.Equal("1200", page.TextBox_Area1.Text)
+            Assert.Equal("30", page.TextBox_UnConditionedArea_1.Text)
+            Assert.Equal("30.00", page.TextBox_TotalUnconditioned.Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box the code shows with the button of that text (Mono's message
+    ''' boxes are forms), so a prompt inside a handler does not wait for a user.
+    ''' </summary>
+    Private Shared Sub AnswerNextMessageBox(ByVal button As String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each frm As Form In Application.OpenForms
+                                   Dim b = frm.Controls.OfType(Of Button)().FirstOrDefault(Function(c) c.Text.Replace("&", "") = button)
+                                   If b IsNot Nothing Then
+                                       t.Dispose()
+                                       b.PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub PreviousRatingImportIsCheckedAndKept()
+        Dim f = DecFile()
+        f.UPRN = "UPRN-000000000001" : f.TUFA = 1000
+        Dim xml = Path.GetTempFileName()
+        IO.File.WriteAllText(xml, "<CEPC:Reports xmlns:CEPC=""urn:x""><CEPC:Report><Report-Header><Report-Type>1</Report-Type>" &
+            "<Property-Details><UPRN>000000000001</UPRN></Property-Details></Report-Header><Display-Certificate><DEC-Status>0</DEC-Status>" &
+            "<Technical-Information><Main-Heating-Fuel>Natural Gas</Main-Heating-Fuel></Technical-Information><This-Assessment>" &
+            "<Nominated-Date>2023-04-01</Nominated-Date><Energy-Rating>85</Energy-Rating><Electricity-CO2>40.5</Electricity-CO2>" &
+            "<Heating-CO2>20</Heating-CO2><Renewables-CO2>1</Renewables-CO2></This-Assessment></Display-Certificate><OR-Operational-Rating>" &
+            "<OR-Benchmark-Data><Benchmarks><Benchmark><TUFA>1040</TUFA></Benchmark></Benchmarks></OR-Benchmark-Data></OR-Operational-Rating></CEPC:Report></CEPC:Reports>")
+        Using page = Shown(Of decpg3_Previous_OR)()
+            Dim import = GetType(decpg3_Previous_OR).GetMethod("ImpXMLData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            ' Same building, fuel and area within 5 %, valid to the current nominated date: no question.
+            Dim args As Object() = {xml, New String(5) {}, True}
+            import.Invoke(page, args)
+            Assert.Equal({"2023-04-01", "85", "40.5", "20", "1"}, CType(args(1), String()).Take(5))
+            ' An area 6 % off is questioned, and No drops the import.
+            f.TUFA = 1106
+            args = {xml, New String(5) {}, True}
+            AnswerNextMessageBox("No")
+            import.Invoke(page, args)
+            Assert.Null(args(1))
+        End Using
+        IO.File.Delete(xml)
+
+        f.HavePrev1 = True : f.NominatedDate(1) = #4/1/2023# : f.PreviousOR(0) = 85 : f.PreviousORMM(0) = 4 : f.PreviousORYYYY(0) = 2023
+        f.EnergyRating(1) = 85 : f.ElectricityCO2(1) = 40.5D : f.HeatingCO2(1) = 20 : f.RenewablesCO2(1) = 1
+        f = Reopened()
+        Using page = Shown(Of decpg3_Previous_OR)()
+            Assert.Equal({"85", "4", "2023", "40.50"}, {page.TextBox_Previous_OR1.Text, page.TextBox_Previous_OR1_Month.Text, page.TextBox_Previous_OR1_Year.Text, page.TextBox_Previous_OR1_ElecCO2.Text})
+            Assert.True(page.PY1Clear.Enabled And page.PY2Import.Enabled)
+            page.DataUpload()
+        End Using
+        Assert.Equal(#4/1/2023#, f.NominatedDate(1).Value)
+        f.CheckForData(Nothing, True)
+        Assert.True(f.p_PastData)
+        Using page = Shown(Of decpg3_Previous_OR)()
+            page.PY1Clear.PerformClick()
+            page.DataUpload()
+        End Using
+        Assert.False(f.HavePrev1)
+    End Sub
+End Class
