@@ -142,4 +142,56 @@ Public Class DECPagesExistingTests
         End Using
         Assert.False(f.HavePrev1)
     End Sub
+
+    ''' <summary>
+    ''' The office benchmark's carbon figures, with the gas part (55 % degree-day dependent) scaled by
+    ''' the London degree days of the assessment year against the 2021 base: 120 kWh/m² gives
+    ''' (54 + 66 × 2079 / 2021) × 0.19 = 23.16 kgCO2/m²; electricity (0 %) stays 95 × 0.55 = 52.25.
+    ''' </summary>
+    <Fact>
+    Public Sub DegreeDayPageShowsCorrectedBenchmarks()
+        Dim f = DecFile()
+        f.AssessmentEndDate = #4/1/2024#
+        Using page = Shown(Of decpg4a_DegreeDay)()
+            Assert.Equal(1, page.TabControl1.TabPages.Count)
+            Assert.Equal("GENERAL OFFICE", page.TabPage1.Text)
+            Assert.Equal("2,079.00", page.TextBox_LDD.Text)
+            Assert.Equal("1", page.TextBox_DD_Region.Text)
+            Assert.Equal({"52.25 (kgCO2/m²)", "23.16 (kgCO2/m²)", "75.41 (kgCO2/m²)"}, {page.TextBox12.Text, page.TextBox13.Text, page.TextBox14.Text})
+            Assert.False(page.DataUpload())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Without a heating meter the heating electricity is the office benchmark's degree-day
+    ''' dependent share of the total, 0.55 × 23/75, as Calc365EnergyData takes it: 50000 kWh gives
+    ''' 8433.33 kWh. With a meter the reading is kept as entered.
+    ''' </summary>
+    <Fact>
+    Public Sub ElectricHeatingPageSplitsOrKeepsTheHeatingElectricity()
+        Dim f = DecFile("Electricity")
+        Using page = Shown(Of decpg5_Electric_Heating)()
+            Assert.Equal(1, page.ComboBox_Electric_Heating_Metered.SelectedIndex)
+            Assert.Equal("50000", page.FuelDataEntry1.TextBoxText)
+            Assert.True(page.Button_Next.Enabled)
+            page.DataUpload()
+        End Using
+        Assert.Equal(8433.33D, f.ThermalConsumption.Value)
+        Assert.Equal(f.FuelEndDate(0), f.ThermalEndDate)
+        Using page = Shown(Of decpg5_Electric_Heating)()
+            page.ComboBox_Electric_Heating_Metered.SelectedIndex = 0
+            page.FuelDataEntry2.TextBoxText = "60000"
+            Assert.False(page.Button_Next.Enabled)
+            page.FuelDataEntry2.TextBoxText = "20000"
+            Assert.True(page.Button_Next.Enabled)
+            page.DataUpload()
+        End Using
+        f = Reopened()
+        f.CheckForData(Nothing, True)
+        Assert.True(f.p_ElecHeat)
+        Using page = Shown(Of decpg5_Electric_Heating)()
+            Assert.Equal(0, page.ComboBox_Electric_Heating_Metered.SelectedIndex)
+            Assert.Equal("20000", page.FuelDataEntry2.TextBoxText)
+        End Using
+    End Sub
 End Class
