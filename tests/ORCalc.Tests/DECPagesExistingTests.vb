@@ -194,4 +194,39 @@ Public Class DECPagesExistingTests
             Assert.Equal("20000", page.FuelDataEntry2.TextBoxText)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SeparablesPageShowsSavedUsesWithAnnualTotals()
+        Dim f = DecFile()
+        f.TUFA = 1000 : f.BenchmarksTUFA(0) = 1000 : f.SpecialsFloorArea(0) = 50
+        f.Sp1Consumption(0) = 1825 : f.Sp1StartDate(0) = #4/1/2023# : f.Sp1EndDate(0) = #3/24/2024#
+        ' Left over in area 2, which this file has no benchmark for.
+        f.Sp2Consumption(3) = 5 : f.Sp2StartDate(3) = #4/1/2023# : f.Sp2EndDate(3) = #3/31/2024#
+        f.CheckForData(Nothing, True)
+        Using page = Shown(Of decpg7_Separables)()
+            Assert.Equal("GENERAL OFFICE", Assert.Single(page.TabControl1.TabPages.Cast(Of TabPage)).Text)
+            Assert.Equal({"Yes", "50"}, {page.ComboBox1.SelectedItem, page.TextBox_B1_SeparableArea.Text})
+            Assert.True(page.FuelDataEntry1.CheckBox1.Checked)
+            ' 1825 kWh over 358 days is 1860.68 kWh a year.
+            Assert.Equal("1,860.68", page.TextBox_Separable_1.Text)
+            Assert.True(page.FuelDataEntry2.Enabled)
+            Assert.False(page.FuelDataEntry3.Enabled)
+            page.FuelDataEntry2.CheckBox1.Checked = True
+            page.FuelDataEntry2.TextBoxText = "7300"
+            page.FuelDataEntry2.MaskedTextBox1Text = CStr(#4/1/2023#)
+            Assert.False(page.Button_Next.Enabled)
+            page.FuelDataEntry2.MaskedTextBox2Text = CStr(#3/31/2024#)
+            Assert.Equal("7,300.00", page.TextBox_Separable_2.Text)
+            Assert.True(page.Button_Next.Enabled)
+            page.DataUpload()
+        End Using
+        Assert.Equal(7300D, f.Sp1Consumption(1).Value)
+        Assert.Null(f.Sp2Consumption(3))
+        f = Reopened()
+        f.CheckForData(Nothing, True)
+        Assert.True(f.p_SepConsumption)
+        Using page = Shown(Of decpg7_Separables)()
+            Assert.Equal({"1,860.68", "7,300.00"}, {page.TextBox_Separable_1.Text, page.TextBox_Separable_2.Text})
+        End Using
+    End Sub
 End Class
