@@ -229,4 +229,35 @@ Public Class DECPagesExistingTests
             Assert.Equal({"1,860.68", "7,300.00"}, {page.TextBox_Separable_1.Text, page.TextBox_Separable_2.Text})
         End Using
     End Sub
+
+    <Fact>
+    Public Sub RenewablesPageTotalsByTypeAndACreatedEntryFollowsItsType()
+        Dim f = DecFile()
+        f.OSRName = {"Solar PV"} : f.OSRType = New Integer?() {0} : f.OSRGeneration = New Decimal?() {3650}
+        f.OSRStartDate = New Date?() {#4/1/2023#} : f.OSREndDate = New Date?() {#3/31/2024#}
+        Using page = Shown(Of decpg8_OnSite_Renewables)()
+            Assert.Equal("3,650.00", page.tbElec.Text)
+            page.ComboBox_OSR_Type.SelectedIndex = 1
+            page.TextBox_OSR_Name.Text = "Solar thermal"
+            page.Button_Create_New_OSR.PerformClick()
+            Assert.False(page.Button_Next.Enabled)
+            Dim made = page.NewFDataE(0)
+            made.GenerationText = "1000"
+            made.MaskedTextBox1Text = CStr(#4/1/2023#)
+            made.MaskedTextBox2Text = CStr(#3/31/2024#)
+            Assert.Equal({"3,650.00", "1,000.00"}, {page.tbElec.Text, page.tbHeat.Text})
+            Assert.True(page.Button_Next.Enabled)
+            CType(made.Controls.Find("ComboBox_OSR_Type", True)(0), ComboBox).SelectedIndex = 0
+            Assert.Equal({"4,650.00", "0.00"}, {page.tbElec.Text, page.tbHeat.Text})
+            page.DataUpload()
+        End Using
+        Assert.Equal({"Solar PV", "Solar thermal"}, f.OSRName)
+        Assert.Equal(New Integer?() {0, 0}, f.OSRType)
+        f = Reopened()
+        f.CheckForData(Nothing, True)
+        Assert.True(f.p_OSRGeneration)
+        Using page = Shown(Of decpg8_OnSite_Renewables)()
+            Assert.Equal("4,650.00", page.tbElec.Text)
+        End Using
+    End Sub
 End Class
