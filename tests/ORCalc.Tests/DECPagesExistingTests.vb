@@ -260,4 +260,32 @@ Public Class DECPagesExistingTests
             Assert.Equal("4,650.00", page.tbElec.Text)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' District heating needs its factor before Next; 5000 kWh at 0.2 kgCO2/kWh is 1 tCO2. A heating
+    ''' OSR displaces the main heating fuel at 80 % efficiency: 800 kWh of smokeless fuel's 0.35 is
+    ''' 0.35 tCO2.
+    ''' </summary>
+    <Fact>
+    Public Sub CO2PageTakesMissingFactorsAndShowsTheCO2()
+        Dim f = DecFile("Smokeless Fuel")
+        f.FuelConsumption(10) = 5000 : f.FuelStartDate(10) = #4/1/2023# : f.FuelEndDate(10) = #3/31/2024#
+        f.OSRName = {"Solar thermal"} : f.OSRType = New Integer?() {1} : f.OSRGeneration = New Decimal?() {800}
+        f.OSRStartDate = New Date?() {#4/1/2023#} : f.OSREndDate = New Date?() {#3/31/2024#}
+        Using page = Shown(Of decpg9_CO2)()
+            Assert.False(page.Button_Next.Enabled)
+            Assert.False(page.TextBox_CO2factor_Other.Enabled)
+            page.TextBox_CO2factor_DistrictHeating.Text = "0.2"
+            Assert.True(page.Button_Next.Enabled)
+            Assert.Equal({"1.00", "0.35"}, {page.TextBox_DistrictHeating_CO2.Text, page.TextBox_SmokelessFuel_CO2_D.Text})
+            page.DataUpload()
+        End Using
+        f = Reopened()
+        f.CheckForData(Nothing, True)
+        Assert.True(f.p_CO2Factors)
+        Using page = Shown(Of decpg9_CO2)()
+            Assert.Equal("0.2", page.TextBox_CO2factor_DistrictHeating.Text)
+            Assert.True(page.Button_Next.Enabled)
+        End Using
+    End Sub
 End Class
