@@ -7,6 +7,11 @@ Imports System.IO
 Public Class DECPagesExistingTests
     Implements IDisposable
 
+    Public Sub New()
+        ' The pages' date boxes are dd/MM/yyyy, as in the UK.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+    End Sub
+
     ''' <summary>
     ''' The main window is closed after each test, so none of its controls is left for the
     ''' finalizer when the test domain unloads (Mono's X11 driver fails there); Start makes a new one.
@@ -21,7 +26,6 @@ Public Class DECPagesExistingTests
     ''' </summary>
     Private Shared Function DecFile(Optional ByVal mhf As String = "Natural Gas") As ORCFile
         Dim f = NewFile(True, False)
-        RemoveHandler f.CheckMyPropertiesNow, AddressOf MenuUpdate ' TEMP: Mono's Find does not search submenus
         With f
             .Address(5) = "SW1A 1AA" : .MainHeatingFuel = mhf
             .MainBenchmark = "GENERAL OFFICE" : .Benchmarks(0) = "GENERAL OFFICE" : .BenchmarksNames(0) = "Offices"
@@ -49,6 +53,7 @@ Public Class DECPagesExistingTests
         ActiveFile.WriteXML(w, Outputs.ORCType.Dec, False)
         w.Close()
         ActiveFile = New ORCFile(SV, GV)
+        AddHandler ActiveFile.CheckMyPropertiesNow, AddressOf MenuUpdate
         Assert.True(ActiveFile.ReadXML(file))
         IO.File.Delete(file)
         Return ActiveFile
