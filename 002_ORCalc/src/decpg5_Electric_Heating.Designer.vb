@@ -69,7 +69,7 @@ Partial Class decpg5_Electric_Heating
         '
         'CalPopUP
         '
-        Me.CalPopUP.Location = New System.Drawing.Point(530, 10)
+        Me.CalPopUP.Location = New System.Drawing.Point(590, 10)
         Me.CalPopUP.Name = "CalPopUP"
         Me.CalPopUP.Size = New System.Drawing.Size(238, 196)
         Me.CalPopUP.TabIndex = 52
@@ -90,7 +90,7 @@ Partial Class decpg5_Electric_Heating
         Me.GroupBox2.ForeColor = System.Drawing.Color.Black
         Me.GroupBox2.Location = New System.Drawing.Point(10, 10)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(508, 155)
+        Me.GroupBox2.Size = New System.Drawing.Size(570, 165)
         Me.GroupBox2.TabIndex = 51
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Main Heating Fuel"
@@ -106,7 +106,7 @@ Partial Class decpg5_Electric_Heating
         Me.FuelDataEntry2.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry2.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry2.Name = "FuelDataEntry2"
-        Me.FuelDataEntry2.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry2.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry2.TabIndex = 1
         Me.FuelDataEntry2.TextBoxText = ""
         '
@@ -190,12 +190,12 @@ Partial Class decpg5_Electric_Heating
         Me.FuelDataEntry1.DDBox1SelectedItem = Nothing
         Me.FuelDataEntry1.Enabled = False
         Me.FuelDataEntry1.LabelText = "Total Electricity"
-        Me.FuelDataEntry1.Location = New System.Drawing.Point(15, 115)
+        Me.FuelDataEntry1.Location = New System.Drawing.Point(15, 121)
         Me.FuelDataEntry1.Margin = New System.Windows.Forms.Padding(0)
         Me.FuelDataEntry1.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry1.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry1.Name = "FuelDataEntry1"
-        Me.FuelDataEntry1.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry1.Size = New System.Drawing.Size(540, 36)
         Me.FuelDataEntry1.TabIndex = 0
         Me.FuelDataEntry1.TextBoxText = ""
         '

@@ -406,7 +406,7 @@ Partial Class decpg7_Separables
         Me.GroupBox1.ForeColor = System.Drawing.Color.Black
         Me.GroupBox1.Location = New System.Drawing.Point(10, 32)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(495, 360)
+        Me.GroupBox1.Size = New System.Drawing.Size(560, 360)
         Me.GroupBox1.TabIndex = 35
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Separable Energy Consumption Data"
@@ -422,7 +422,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry1.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry1.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry1.Name = "FuelDataEntry1"
-        Me.FuelDataEntry1.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry1.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry1.TabIndex = 0
         Me.FuelDataEntry1.TextBoxText = ""
         '
@@ -493,7 +493,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry2.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry2.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry2.Name = "FuelDataEntry2"
-        Me.FuelDataEntry2.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry2.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry2.TabIndex = 1
         Me.FuelDataEntry2.TextBoxText = ""
         '
@@ -508,7 +508,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry3.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry3.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry3.Name = "FuelDataEntry3"
-        Me.FuelDataEntry3.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry3.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry3.TabIndex = 2
         Me.FuelDataEntry3.TextBoxText = ""
         '
@@ -523,7 +523,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry4.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry4.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry4.Name = "FuelDataEntry4"
-        Me.FuelDataEntry4.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry4.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry4.TabIndex = 3
         Me.FuelDataEntry4.TextBoxText = ""
         '
@@ -538,7 +538,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry5.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry5.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry5.Name = "FuelDataEntry5"
-        Me.FuelDataEntry5.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry5.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry5.TabIndex = 4
         Me.FuelDataEntry5.TextBoxText = ""
         '
@@ -553,7 +553,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry6.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry6.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry6.Name = "FuelDataEntry6"
-        Me.FuelDataEntry6.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry6.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry6.TabIndex = 5
         Me.FuelDataEntry6.TextBoxText = ""
         '
@@ -568,7 +568,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry7.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry7.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry7.Name = "FuelDataEntry7"
-        Me.FuelDataEntry7.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry7.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry7.TabIndex = 6
         Me.FuelDataEntry7.TextBoxText = ""
         '
@@ -583,7 +583,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry8.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry8.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry8.Name = "FuelDataEntry8"
-        Me.FuelDataEntry8.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry8.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry8.TabIndex = 7
         Me.FuelDataEntry8.TextBoxText = ""
         '
@@ -598,7 +598,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry9.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry9.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry9.Name = "FuelDataEntry9"
-        Me.FuelDataEntry9.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry9.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry9.TabIndex = 8
         Me.FuelDataEntry9.TextBoxText = ""
         '
@@ -613,7 +613,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry10.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry10.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry10.Name = "FuelDataEntry10"
-        Me.FuelDataEntry10.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry10.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry10.TabIndex = 15
         Me.FuelDataEntry10.TextBoxText = ""
         '
@@ -628,7 +628,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry11.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry11.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry11.Name = "FuelDataEntry11"
-        Me.FuelDataEntry11.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry11.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry11.TabIndex = 9
         Me.FuelDataEntry11.TextBoxText = ""
         '
@@ -643,7 +643,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry12.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry12.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry12.Name = "FuelDataEntry12"
-        Me.FuelDataEntry12.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry12.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry12.TabIndex = 14
         Me.FuelDataEntry12.TextBoxText = ""
         '
@@ -1091,7 +1091,7 @@ Partial Class decpg7_Separables
         Me.GroupBox3.ForeColor = System.Drawing.Color.Black
         Me.GroupBox3.Location = New System.Drawing.Point(10, 32)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(495, 360)
+        Me.GroupBox3.Size = New System.Drawing.Size(560, 360)
         Me.GroupBox3.TabIndex = 39
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Separable Energy Consumption Data"
@@ -1107,7 +1107,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry13.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry13.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry13.Name = "FuelDataEntry13"
-        Me.FuelDataEntry13.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry13.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry13.TabIndex = 0
         Me.FuelDataEntry13.TextBoxText = ""
         '
@@ -1178,7 +1178,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry14.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry14.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry14.Name = "FuelDataEntry14"
-        Me.FuelDataEntry14.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry14.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry14.TabIndex = 1
         Me.FuelDataEntry14.TextBoxText = ""
         '
@@ -1193,7 +1193,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry15.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry15.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry15.Name = "FuelDataEntry15"
-        Me.FuelDataEntry15.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry15.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry15.TabIndex = 2
         Me.FuelDataEntry15.TextBoxText = ""
         '
@@ -1208,7 +1208,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry16.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry16.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry16.Name = "FuelDataEntry16"
-        Me.FuelDataEntry16.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry16.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry16.TabIndex = 3
         Me.FuelDataEntry16.TextBoxText = ""
         '
@@ -1223,7 +1223,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry17.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry17.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry17.Name = "FuelDataEntry17"
-        Me.FuelDataEntry17.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry17.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry17.TabIndex = 4
         Me.FuelDataEntry17.TextBoxText = ""
         '
@@ -1238,7 +1238,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry18.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry18.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry18.Name = "FuelDataEntry18"
-        Me.FuelDataEntry18.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry18.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry18.TabIndex = 5
         Me.FuelDataEntry18.TextBoxText = ""
         '
@@ -1253,7 +1253,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry19.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry19.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry19.Name = "FuelDataEntry19"
-        Me.FuelDataEntry19.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry19.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry19.TabIndex = 6
         Me.FuelDataEntry19.TextBoxText = ""
         '
@@ -1268,7 +1268,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry20.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry20.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry20.Name = "FuelDataEntry20"
-        Me.FuelDataEntry20.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry20.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry20.TabIndex = 7
         Me.FuelDataEntry20.TextBoxText = ""
         '
@@ -1283,7 +1283,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry21.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry21.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry21.Name = "FuelDataEntry21"
-        Me.FuelDataEntry21.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry21.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry21.TabIndex = 8
         Me.FuelDataEntry21.TextBoxText = ""
         '
@@ -1298,7 +1298,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry22.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry22.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry22.Name = "FuelDataEntry22"
-        Me.FuelDataEntry22.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry22.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry22.TabIndex = 15
         Me.FuelDataEntry22.TextBoxText = ""
         '
@@ -1313,7 +1313,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry23.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry23.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry23.Name = "FuelDataEntry23"
-        Me.FuelDataEntry23.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry23.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry23.TabIndex = 9
         Me.FuelDataEntry23.TextBoxText = ""
         '
@@ -1328,7 +1328,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry24.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry24.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry24.Name = "FuelDataEntry24"
-        Me.FuelDataEntry24.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry24.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry24.TabIndex = 14
         Me.FuelDataEntry24.TextBoxText = ""
         '
@@ -1775,7 +1775,7 @@ Partial Class decpg7_Separables
         Me.GroupBox5.ForeColor = System.Drawing.Color.Black
         Me.GroupBox5.Location = New System.Drawing.Point(10, 32)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(495, 360)
+        Me.GroupBox5.Size = New System.Drawing.Size(560, 360)
         Me.GroupBox5.TabIndex = 39
         Me.GroupBox5.TabStop = False
         Me.GroupBox5.Text = "Separable Energy Consumption Data"
@@ -1791,7 +1791,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry25.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry25.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry25.Name = "FuelDataEntry25"
-        Me.FuelDataEntry25.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry25.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry25.TabIndex = 0
         Me.FuelDataEntry25.TextBoxText = ""
         '
@@ -1862,7 +1862,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry26.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry26.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry26.Name = "FuelDataEntry26"
-        Me.FuelDataEntry26.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry26.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry26.TabIndex = 1
         Me.FuelDataEntry26.TextBoxText = ""
         '
@@ -1877,7 +1877,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry27.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry27.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry27.Name = "FuelDataEntry27"
-        Me.FuelDataEntry27.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry27.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry27.TabIndex = 2
         Me.FuelDataEntry27.TextBoxText = ""
         '
@@ -1892,7 +1892,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry28.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry28.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry28.Name = "FuelDataEntry28"
-        Me.FuelDataEntry28.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry28.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry28.TabIndex = 3
         Me.FuelDataEntry28.TextBoxText = ""
         '
@@ -1907,7 +1907,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry29.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry29.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry29.Name = "FuelDataEntry29"
-        Me.FuelDataEntry29.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry29.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry29.TabIndex = 4
         Me.FuelDataEntry29.TextBoxText = ""
         '
@@ -1922,7 +1922,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry30.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry30.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry30.Name = "FuelDataEntry30"
-        Me.FuelDataEntry30.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry30.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry30.TabIndex = 5
         Me.FuelDataEntry30.TextBoxText = ""
         '
@@ -1937,7 +1937,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry31.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry31.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry31.Name = "FuelDataEntry31"
-        Me.FuelDataEntry31.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry31.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry31.TabIndex = 6
         Me.FuelDataEntry31.TextBoxText = ""
         '
@@ -1952,7 +1952,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry32.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry32.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry32.Name = "FuelDataEntry32"
-        Me.FuelDataEntry32.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry32.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry32.TabIndex = 7
         Me.FuelDataEntry32.TextBoxText = ""
         '
@@ -1967,7 +1967,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry33.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry33.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry33.Name = "FuelDataEntry33"
-        Me.FuelDataEntry33.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry33.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry33.TabIndex = 8
         Me.FuelDataEntry33.TextBoxText = ""
         '
@@ -1982,7 +1982,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry34.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry34.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry34.Name = "FuelDataEntry34"
-        Me.FuelDataEntry34.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry34.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry34.TabIndex = 15
         Me.FuelDataEntry34.TextBoxText = ""
         '
@@ -1997,7 +1997,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry35.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry35.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry35.Name = "FuelDataEntry35"
-        Me.FuelDataEntry35.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry35.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry35.TabIndex = 9
         Me.FuelDataEntry35.TextBoxText = ""
         '
@@ -2012,7 +2012,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry36.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry36.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry36.Name = "FuelDataEntry36"
-        Me.FuelDataEntry36.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry36.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry36.TabIndex = 14
         Me.FuelDataEntry36.TextBoxText = ""
         '
@@ -2459,7 +2459,7 @@ Partial Class decpg7_Separables
         Me.GroupBox7.ForeColor = System.Drawing.Color.Black
         Me.GroupBox7.Location = New System.Drawing.Point(10, 32)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(495, 360)
+        Me.GroupBox7.Size = New System.Drawing.Size(560, 360)
         Me.GroupBox7.TabIndex = 39
         Me.GroupBox7.TabStop = False
         Me.GroupBox7.Text = "Separable Energy Consumption Data"
@@ -2475,7 +2475,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry37.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry37.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry37.Name = "FuelDataEntry37"
-        Me.FuelDataEntry37.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry37.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry37.TabIndex = 0
         Me.FuelDataEntry37.TextBoxText = ""
         '
@@ -2546,7 +2546,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry38.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry38.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry38.Name = "FuelDataEntry38"
-        Me.FuelDataEntry38.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry38.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry38.TabIndex = 1
         Me.FuelDataEntry38.TextBoxText = ""
         '
@@ -2561,7 +2561,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry39.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry39.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry39.Name = "FuelDataEntry39"
-        Me.FuelDataEntry39.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry39.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry39.TabIndex = 2
         Me.FuelDataEntry39.TextBoxText = ""
         '
@@ -2576,7 +2576,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry40.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry40.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry40.Name = "FuelDataEntry40"
-        Me.FuelDataEntry40.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry40.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry40.TabIndex = 3
         Me.FuelDataEntry40.TextBoxText = ""
         '
@@ -2591,7 +2591,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry41.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry41.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry41.Name = "FuelDataEntry41"
-        Me.FuelDataEntry41.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry41.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry41.TabIndex = 4
         Me.FuelDataEntry41.TextBoxText = ""
         '
@@ -2606,7 +2606,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry42.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry42.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry42.Name = "FuelDataEntry42"
-        Me.FuelDataEntry42.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry42.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry42.TabIndex = 5
         Me.FuelDataEntry42.TextBoxText = ""
         '
@@ -2621,7 +2621,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry43.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry43.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry43.Name = "FuelDataEntry43"
-        Me.FuelDataEntry43.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry43.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry43.TabIndex = 6
         Me.FuelDataEntry43.TextBoxText = ""
         '
@@ -2636,7 +2636,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry44.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry44.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry44.Name = "FuelDataEntry44"
-        Me.FuelDataEntry44.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry44.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry44.TabIndex = 7
         Me.FuelDataEntry44.TextBoxText = ""
         '
@@ -2651,7 +2651,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry45.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry45.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry45.Name = "FuelDataEntry45"
-        Me.FuelDataEntry45.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry45.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry45.TabIndex = 8
         Me.FuelDataEntry45.TextBoxText = ""
         '
@@ -2666,7 +2666,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry46.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry46.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry46.Name = "FuelDataEntry46"
-        Me.FuelDataEntry46.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry46.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry46.TabIndex = 15
         Me.FuelDataEntry46.TextBoxText = ""
         '
@@ -2681,7 +2681,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry47.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry47.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry47.Name = "FuelDataEntry47"
-        Me.FuelDataEntry47.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry47.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry47.TabIndex = 9
         Me.FuelDataEntry47.TextBoxText = ""
         '
@@ -2696,7 +2696,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry48.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry48.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry48.Name = "FuelDataEntry48"
-        Me.FuelDataEntry48.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry48.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry48.TabIndex = 14
         Me.FuelDataEntry48.TextBoxText = ""
         '
@@ -3143,7 +3143,7 @@ Partial Class decpg7_Separables
         Me.GroupBox9.ForeColor = System.Drawing.Color.Black
         Me.GroupBox9.Location = New System.Drawing.Point(10, 32)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(495, 360)
+        Me.GroupBox9.Size = New System.Drawing.Size(560, 360)
         Me.GroupBox9.TabIndex = 39
         Me.GroupBox9.TabStop = False
         Me.GroupBox9.Text = "Separable Energy Consumption Data"
@@ -3159,7 +3159,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry49.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry49.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry49.Name = "FuelDataEntry49"
-        Me.FuelDataEntry49.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry49.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry49.TabIndex = 0
         Me.FuelDataEntry49.TextBoxText = ""
         '
@@ -3230,7 +3230,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry50.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry50.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry50.Name = "FuelDataEntry50"
-        Me.FuelDataEntry50.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry50.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry50.TabIndex = 1
         Me.FuelDataEntry50.TextBoxText = ""
         '
@@ -3245,7 +3245,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry51.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry51.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry51.Name = "FuelDataEntry51"
-        Me.FuelDataEntry51.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry51.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry51.TabIndex = 2
         Me.FuelDataEntry51.TextBoxText = ""
         '
@@ -3260,7 +3260,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry52.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry52.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry52.Name = "FuelDataEntry52"
-        Me.FuelDataEntry52.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry52.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry52.TabIndex = 3
         Me.FuelDataEntry52.TextBoxText = ""
         '
@@ -3275,7 +3275,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry53.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry53.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry53.Name = "FuelDataEntry53"
-        Me.FuelDataEntry53.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry53.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry53.TabIndex = 4
         Me.FuelDataEntry53.TextBoxText = ""
         '
@@ -3290,7 +3290,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry54.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry54.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry54.Name = "FuelDataEntry54"
-        Me.FuelDataEntry54.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry54.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry54.TabIndex = 5
         Me.FuelDataEntry54.TextBoxText = ""
         '
@@ -3305,7 +3305,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry55.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry55.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry55.Name = "FuelDataEntry55"
-        Me.FuelDataEntry55.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry55.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry55.TabIndex = 6
         Me.FuelDataEntry55.TextBoxText = ""
         '
@@ -3320,7 +3320,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry56.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry56.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry56.Name = "FuelDataEntry56"
-        Me.FuelDataEntry56.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry56.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry56.TabIndex = 7
         Me.FuelDataEntry56.TextBoxText = ""
         '
@@ -3335,7 +3335,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry57.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry57.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry57.Name = "FuelDataEntry57"
-        Me.FuelDataEntry57.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry57.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry57.TabIndex = 8
         Me.FuelDataEntry57.TextBoxText = ""
         '
@@ -3350,7 +3350,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry58.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry58.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry58.Name = "FuelDataEntry58"
-        Me.FuelDataEntry58.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry58.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry58.TabIndex = 15
         Me.FuelDataEntry58.TextBoxText = ""
         '
@@ -3365,7 +3365,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry59.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry59.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry59.Name = "FuelDataEntry59"
-        Me.FuelDataEntry59.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry59.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry59.TabIndex = 9
         Me.FuelDataEntry59.TextBoxText = ""
         '
@@ -3380,7 +3380,7 @@ Partial Class decpg7_Separables
         Me.FuelDataEntry60.MaskedTextBox1Text = "  /  /"
         Me.FuelDataEntry60.MaskedTextBox2Text = "  /  /"
         Me.FuelDataEntry60.Name = "FuelDataEntry60"
-        Me.FuelDataEntry60.Size = New System.Drawing.Size(472, 30)
+        Me.FuelDataEntry60.Size = New System.Drawing.Size(540, 30)
         Me.FuelDataEntry60.TabIndex = 14
         Me.FuelDataEntry60.TextBoxText = ""
         '

@@ -1104,7 +1104,7 @@ Partial Class decpg9_CO2
         'decpg9_CO2
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoScroll = True
         Me.AutoScrollMinSize = New System.Drawing.Size(800, 600)
         Me.BackColor = System.Drawing.Color.White

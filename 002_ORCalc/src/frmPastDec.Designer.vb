@@ -65,7 +65,7 @@ Partial Class frmPastDec
         Me.MinimizeBox = False
         Me.Name = "frmPastDec"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Previous DEC"
         Me.ResumeLayout(False)
         Me.PerformLayout()
