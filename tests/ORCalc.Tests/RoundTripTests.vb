@@ -14,11 +14,9 @@ Public Class RoundTripTests
         "OSRName OSRStartDate OSREndDate OSRGeneration OSRType ARInspectionDate ARValidUntil ARIssueDate ARNominatedDate OSRUsed ARSpecialsArea " &
         "ServicesName ServicesQty SelectID LowCode LowRecs LowImpact MedCode MedRecs MedImpact HighCode HighRecs HighImpact ARRecs ARImpact").Split(" "c)
 
-    ''' <summary>A DEC and AR file with every page filled, as the open file (its menus left out).</summary>
+    ''' <summary>A DEC and AR file with every page filled, as the open file.</summary>
     Private Function Filled() As ORCFile
-        Start()
-        Dim f As New ORCFile(SV, GV) With {.DECCheck = True, .ARCheck = True}
-        ActiveFile = f
+        Dim f = NewFile(True, True)
         Dim y23 As Date = #1/1/2023#, e23 As Date = #12/31/2023#
         With f
             .Status = "entered" : .CertificateNumber = "EXAM000001" : .EAName = "Alex Assessor" : .AccreditationSchemeName = "Example Scheme"
