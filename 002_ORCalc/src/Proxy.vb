@@ -84,7 +84,7 @@ Public Class Proxy
     Private Sub butSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSetup.Click
         ORC_MDI_Pages.MDIChangePage(Nothing)
         ' The offline setup needs an open file with an Assessor Number entered.
-        If String.IsNullOrEmpty(ActiveFile.CertificateNumber) = False Then
+        If ActiveFile IsNot Nothing AndAlso String.IsNullOrEmpty(ActiveFile.CertificateNumber) = False Then
             If MsgBox("Do you want to continue with the following Assessor Number: " & ActiveFile.CertificateNumber, MsgBoxStyle.YesNo, "OR Calculation Software") = MsgBoxResult.Yes Then
                 Dim frm As New frmNoConnection
                 frm.ShowDialog()
