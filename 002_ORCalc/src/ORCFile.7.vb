@@ -179,8 +179,6 @@ Partial Friend Class ORCFile
                 writer.WriteEndElement() ' thermal section
             End If
 
-            If OtherName IsNot Nothing Then writer.WriteElementString("Other-Name", OtherName)
-
             If TotalSpecialEnergy.HasValue Then
                 writer.WriteElementString("Total-Special-Energy", TotalSpecialEnergy.Value)
             End If
