@@ -47,36 +47,37 @@ Partial Public Class Initial
     End Sub
 
     ''' <summary>
-    ''' Opens each entry once the one before it is complete, enables Next when every entry the file
-    ''' needs is complete and tells ActiveFile when that changes. With ShowComment the first
+    ''' Opens each entry once every entry before it is complete, enables Next when every entry the
+    ''' file needs is complete and tells ActiveFile when that changes. With ShowComment the first
     ''' incomplete entry is named in Label_Comment.
     ''' </summary>
     Public Sub Enable_Controls_Pg1(ByVal flags As Boolean(), ByVal ShowComment As Boolean)
-        TextBox_Address_Line1.Enabled = flags(0) And flags(1) And flags(2) And flags(3) And flags(4) And flags(5)
-        TextBox_Address_PostTown.Enabled = flags(6)
-        MaskedTextBox_PostCode.Enabled = flags(7)
-        MaskedTextBox_UPRN.Enabled = flags(8)
-        TextBox_Occupier.Enabled = flags(9)
-        ComboBox_Transaction_Type.Enabled = flags(10)
-        ComboBox_HVAC_System.Enabled = flags(12)
-        TextBox_Other_HVAC.Enabled = flags(13) And ComboBox_HVAC_System.SelectedItem = "Other"
-        MaskedTextBox_Main_Heating_Start.Enabled = flags(15) : Button_SetMainHeating_Start.Enabled = flags(15)
-        MaskedTextBox_Main_Heating_End.Enabled = flags(16) : Button_SetMainHeating_End.Enabled = flags(16)
-        ComboBox_Assessment_Period_Alignment.Enabled = flags(17)
-        MaskedTextBox_Nominated_Date.Enabled = flags(18) : Button_Set_Nominated_Date.Enabled = flags(18)
-        MaskedTextBox_Inspection_Date.Enabled = flags(19) : Button_Set_Inspection_Date.Enabled = flags(19)
-
-        ' The transaction type, HVAC and the whole "Initial Energy Data" tab count for a DEC only,
-        ' and the 'Other' details only when 'Other' is chosen.
-        Dim missing As Integer = -1
+        ' The first incomplete entry, 22 when all are complete. The transaction type, HVAC and the
+        ' whole "Initial Energy Data" tab count for a DEC only, the 'Other' details only when
+        ' 'Other' is chosen.
+        Dim missing As Integer = 22
         For i As Integer = 0 To 21
             If (i = 11 Or i >= 13) And Not ActiveFile.DECCheck Then Continue For
             If i = 14 And ComboBox_HVAC_System.SelectedItem <> "Other" Then Continue For
             If Not flags(i) Then missing = i : Exit For
         Next
-        Button_Next.Enabled = (missing = -1)
+        TextBox_Address_Line1.Enabled = missing >= 6
+        TextBox_Address_PostTown.Enabled = missing >= 7
+        MaskedTextBox_PostCode.Enabled = missing >= 8
+        MaskedTextBox_UPRN.Enabled = missing >= 9
+        TextBox_Occupier.Enabled = missing >= 10
+        ComboBox_Transaction_Type.Enabled = missing >= 11
+        ComboBox_HVAC_System.Enabled = missing >= 13
+        TextBox_Other_HVAC.Enabled = missing >= 14 And ComboBox_HVAC_System.SelectedItem = "Other"
+        MaskedTextBox_Main_Heating_Start.Enabled = missing >= 16 : Button_SetMainHeating_Start.Enabled = missing >= 16
+        MaskedTextBox_Main_Heating_End.Enabled = missing >= 17 : Button_SetMainHeating_End.Enabled = missing >= 17
+        ComboBox_Assessment_Period_Alignment.Enabled = missing >= 18
+        MaskedTextBox_Nominated_Date.Enabled = missing >= 19 : Button_Set_Nominated_Date.Enabled = missing >= 19
+        MaskedTextBox_Inspection_Date.Enabled = missing >= 20 : Button_Set_Inspection_Date.Enabled = missing >= 20
+
+        Button_Next.Enabled = (missing = 22)
         If ShowComment Then
-            If missing = -1 Then
+            If missing = 22 Then
                 Label_Comment.Text = ""
                 Label_Comment.ForeColor = Color.Black
             Else
@@ -86,8 +87,8 @@ Partial Public Class Initial
         End If
 
         ' Raised only on a change, and not while a page is being built.
-        If GV.LoadNow = 0 And (missing = -1) <> m_PageValid Then
-            m_PageValid = (missing = -1)
+        If GV.LoadNow = 0 And (missing = 22) <> m_PageValid Then
+            m_PageValid = (missing = 22)
             RaiseEvent PageNowValid("InitialInfo", m_PageValid)
         End If
     End Sub
