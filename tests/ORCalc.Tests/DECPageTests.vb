@@ -1,17 +1,10 @@
 Imports System.IO
-Imports System.Globalization
-Imports System.Threading
 
 ''' <summary>
 ''' The four DEC pages through their Load (UpdateData from the file), edits (DataUpload and the
 ''' file's check), and the Missingbenchmark swap.
 ''' </summary>
 Public Class DECPageTests
-    Public Sub New()
-        ' The pages' date boxes are dd/MM/yyyy, as in the UK.
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
-    End Sub
-
     <Fact>
     Public Sub BenchmarksPageShowsAndStoresCategoriesTypesAndMain()
         Dim f = NewFile(True, False)
