@@ -44,12 +44,12 @@ Public Class decpg1_Benchmarks
         Types.Items.AddRange(Find_Options(CType(sender, ComboBox).SelectedItem))
 
         ' The main benchmark keeps its choice while that category is still in use.
-        Dim Main As Object = ComboBox_Main.SelectedItem
+        Dim MainChoice As Object = ComboBox_Main.SelectedItem
         ComboBox_Main.Items.Clear()
         For Each cb As ComboBox In CategoryBoxes()
             If cb.SelectedIndex > 0 AndAlso Not ComboBox_Main.Items.Contains(cb.SelectedItem) Then ComboBox_Main.Items.Add(cb.SelectedItem)
         Next
-        ComboBox_Main.SelectedItem = Main
+        ComboBox_Main.SelectedItem = MainChoice
 
         CheckControls()
     End Sub
