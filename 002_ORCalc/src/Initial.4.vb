@@ -105,7 +105,7 @@ Partial Public Class Initial
     ''' location in the CIP.
     ''' </summary>
     Public Function CheckPostCode() As Boolean
-        Dim tPC As String = Replace(MaskedTextBox_PostCode.Text.ToUpper, " ", "")
+        Dim tPC As String = MaskedTextBox_PostCode.Text.ToUpper.Replace(" ", "")
         If Not System.Text.RegularExpressions.Regex.IsMatch(tPC, "^[A-Z]{1,2}[0-9R][0-9A-Z]?[0-9][A-Z]{2}$") Then Return True
         Try
             ' An area missing from the CIP gives 0, or throws where the lookup returns "".
