@@ -30,14 +30,17 @@ Public Class frmMDI
     ''' <summary>
     ''' Main sets LoadingCheck before creating this form, so the start runs once: the CIP check,
     ''' then the file named on the command line, or ProjectChoice when none is named or it fails to
-    ''' load. Without a CIP the program closes, as MDIChangePage does; a new ORCFile needs it.
+    ''' load. Without a CIP the program closes, as MDIChangePage does: reading a file needs the CIP.
     ''' </summary>
     Private Sub frmMDI_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If Not LoadingCheck Then Exit Sub
         LoadingCheck = False
         If Not CheckForCIP() Then
             Close()
-        ElseIf LoadArgs Is Nothing OrElse LoadArgs.Length = 0 OrElse Not LoadORC(LoadArgs(0), True) Then
+            Exit Sub
+        End If
+        UpdateInfoBar()
+        If LoadArgs Is Nothing OrElse LoadArgs.Length = 0 OrElse Not LoadORC(LoadArgs(0), True) Then
             ShowProjectChoice()
         End If
     End Sub
