@@ -55,7 +55,7 @@ Partial Class SumOut
         Me.GroupBox_Rating.Controls.Add(Me.PictureBox_DEC)
         Me.GroupBox_Rating.Location = New System.Drawing.Point(12, 44)
         Me.GroupBox_Rating.Name = "GroupBox_Rating"
-        Me.GroupBox_Rating.Size = New System.Drawing.Size(582, 472)
+        Me.GroupBox_Rating.Size = New System.Drawing.Size(582, 492)
         Me.GroupBox_Rating.TabIndex = 1
         Me.GroupBox_Rating.TabStop = False
         Me.GroupBox_Rating.Text = "Rating"
@@ -73,7 +73,7 @@ Partial Class SumOut
         '
         Me.PictureBox_DEC.Location = New System.Drawing.Point(10, 60)
         Me.PictureBox_DEC.Name = "PictureBox_DEC"
-        Me.PictureBox_DEC.Size = New System.Drawing.Size(560, 400)
+        Me.PictureBox_DEC.Size = New System.Drawing.Size(560, 420)
         Me.PictureBox_DEC.TabIndex = 1
         Me.PictureBox_DEC.TabStop = False
         '

@@ -285,7 +285,7 @@ Public Class OutputGenerator
     ''' <summary>Draws the certificate's values (slots of ORCFile.GetDECvalues) as a plain preview.</summary>
     Public Function GenerateDraftBitmap(ByVal DECValues() As String, ByVal iLanguageCode As Integer) As Bitmap
         Dim v As String() = DECValues
-        Dim bmp As New Bitmap(560, 400)
+        Dim bmp As New Bitmap(560, 420)
         Using g As Graphics = Graphics.FromImage(bmp), f As New Font(FontFamily.GenericSansSerif, 9), big As New Font(FontFamily.GenericSansSerif, 20, FontStyle.Bold)
             g.Clear(Color.White)
             g.DrawRectangle(Pens.DarkGreen, 0, 0, bmp.Width - 1, bmp.Height - 1)
@@ -298,7 +298,8 @@ Public Class OutputGenerator
                 "Nominated date: " & v(19) & "    Valid until: " & v(20) & "    Issued: " & v(21),
                 "Total useful floor area: " & v(18) & " m2    Main heating fuel: " & v(16),
                 "Building environment: " & v(17),
-                "Annual energy use (kWh/m2): heating " & v(29) & " (typical " & v(33) & "), electricity " & v(30) & " (typical " & v(34) & ")",
+                "Heating: " & v(29) & " kWh/m2 a year (typical " & v(33) & ")",
+                "Electricity: " & v(30) & " kWh/m2 a year (typical " & v(34) & ")",
                 "Renewables: heating " & v(31) & ", electricity " & v(32),
                 "CO2 (tonnes/year): electricity " & v(47) & ", heating " & v(48) & ", renewables " & v(49),
                 "Previous ratings: " & v(35) & " (" & v(37) & "), " & v(36) & " (" & v(38) & ")",
