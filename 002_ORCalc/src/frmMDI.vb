@@ -30,14 +30,17 @@ Public Class frmMDI
     ''' <summary>
     ''' Main sets LoadingCheck before creating this form, so the start runs once: the CIP check,
     ''' then the file named on the command line, or ProjectChoice when none is named or it fails to
-    ''' load. Without a CIP the program closes, as MDIChangePage does; a new ORCFile needs it.
+    ''' load. Without a CIP the program closes, as MDIChangePage does: reading a file needs the CIP.
     ''' </summary>
     Private Sub frmMDI_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If Not LoadingCheck Then Exit Sub
         LoadingCheck = False
         If Not CheckForCIP() Then
             Close()
-        ElseIf LoadArgs Is Nothing OrElse LoadArgs.Length = 0 OrElse Not LoadORC(LoadArgs(0), True) Then
+            Exit Sub
+        End If
+        UpdateInfoBar()
+        If LoadArgs Is Nothing OrElse LoadArgs.Length = 0 OrElse Not LoadORC(LoadArgs(0), True) Then
             ShowProjectChoice()
         End If
     End Sub
@@ -58,6 +61,7 @@ Public Class frmMDI
         If Not AskToSave() Then Exit Sub
         NewDEC(True)
         UpdateMDIText("")
+        UpdateInfoBar()
         ShowProjectChoice()
     End Sub
 
@@ -287,7 +291,7 @@ Public Class frmMDI
 #End Region
 
     ''' <summary>
-    ''' A fingerprint of the values of every control on the page on screen. With no page open it is
+    ''' A fingerprint of the values of the controls on the page on screen. With no page open it is
     ''' the last baseline (GV.PrevCtrl), as nothing on screen can have changed.
     ''' </summary>
     Public Function ChkCtrlHash() As String
@@ -299,7 +303,8 @@ Public Class frmMDI
 
     Private Sub AddControlValues(ByVal parent As Control, ByVal values As System.Text.StringBuilder)
         For Each c As Control In parent.Controls
-            values.Append(c.Text).Append(vbNullChar)
+            ' Labels only show values, and their text changes with the page's own messages.
+            If Not TypeOf c Is Label Then values.Append(c.Text).Append(vbNullChar)
             If TypeOf c Is CheckBox Then values.Append(CType(c, CheckBox).Checked)
             If TypeOf c Is RadioButton Then values.Append(CType(c, RadioButton).Checked)
             If TypeOf c Is ListBox Then
