@@ -350,4 +350,13 @@ Module Module1
         End If
 
     End Function
+    ''' <summary>
+    ''' Shows a page's check in its comment label: the message in red, or black when it is empty;
+    ''' and enables Next or not.
+    ''' </summary>
+    Public Sub ShowCheck(ByVal Comment As Label, ByVal NextButton As Control, ByVal Message As String, ByVal NextEnabled As Boolean)
+        Comment.ForeColor = If(Message = "", Color.Black, Color.Red)
+        Comment.Text = Message
+        NextButton.Enabled = NextEnabled
+    End Sub
 End Module

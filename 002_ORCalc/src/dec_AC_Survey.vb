@@ -53,13 +53,9 @@ Public Class dec_AC_Survey
         ' A full check, so p_ACSurvey below is the file's own verdict on what was just written.
         RaiseEvent PageNowValid("ACSurvey", True)
         If ActiveFile.p_ACSurvey Then
-            Label11.ForeColor = System.Drawing.Color.Black
-            Label11.Text = ""
-            Button_Next.Enabled = True
+            ShowCheck(Label11, Button_Next, "", True)
         Else
-            Label11.ForeColor = System.Drawing.Color.Red
-            Label11.Text = "Say whether the building has air conditioning and, if it has, whether an inspection has been commissioned."
-            Button_Next.Enabled = False
+            ShowCheck(Label11, Button_Next, "Say whether the building has air conditioning and, if it has, whether an inspection has been commissioned.", False)
         End If
     End Sub
 

@@ -74,13 +74,9 @@ Public Class decpg1_Benchmarks
         ' A full check, so p_Benchmarks below is the file's own verdict on what was just written.
         RaiseEvent PageNowValid("Benchmarks", True)
         If ActiveFile.p_Benchmarks Then
-            Label11.ForeColor = System.Drawing.Color.Black
-            Label11.Text = ""
-            Button_Next.Enabled = True
+            ShowCheck(Label11, Button_Next, "", True)
         Else
-            Label11.ForeColor = System.Drawing.Color.Red
-            Label11.Text = "Choose at least the first benchmark category and its building types, and the main benchmark from the categories chosen."
-            Button_Next.Enabled = False
+            ShowCheck(Label11, Button_Next, "Choose at least the first benchmark category and its building types, and the main benchmark from the categories chosen.", False)
         End If
     End Sub
 

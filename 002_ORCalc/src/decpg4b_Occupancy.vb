@@ -62,13 +62,9 @@ Public Class decpg4b_Occupancy
         ' A full check, so p_OccCorrect below is the file's own verdict on what was just written.
         RaiseEvent PageNowValid("OccCorrect", True)
         If ActiveFile.p_OccCorrect Then
-            Label11.ForeColor = System.Drawing.Color.Black
-            Label11.Text = ""
-            Button_Next.Enabled = True
+            ShowCheck(Label11, Button_Next, "", True)
         Else
-            Label11.ForeColor = System.Drawing.Color.Red
-            Label11.Text = "Choose the occupancy of each benchmark. Extended occupancy needs the hours per year, within the allowed hours shown."
-            Button_Next.Enabled = False
+            ShowCheck(Label11, Button_Next, "Choose the occupancy of each benchmark. Extended occupancy needs the hours per year, within the allowed hours shown.", False)
         End If
     End Sub
 

@@ -88,19 +88,13 @@ Public Class decpg6_Fuel_Consumption
         ' A full check, so the fuel flags below are the file's own verdict on what was just written.
         RaiseEvent PageNowValid("FuelConsumption", True)
         If Not ActiveFile.p_FuelConsumptionExists Then
-            Label11.ForeColor = System.Drawing.Color.Red
-            Label11.Text = "Enter the consumption, start date and end date of the main heating fuel (" & ActiveFile.MainHeatingFuel & "), and complete or clear every other row."
-            Button_Next.Enabled = False
+            ShowCheck(Label11, Button_Next, "Enter the consumption, start date and end date of the main heating fuel (" & ActiveFile.MainHeatingFuel & "), and complete or clear every other row.", False)
         ElseIf Not ActiveFile.p_FuelConsumptionValidData Then
             ' As on the electric heating page, a period out of range warns but does not block.
-            Label11.ForeColor = System.Drawing.Color.Red
-            Label11.Text = "Data Quality Warning! Each measurement period must be 365 days to within 31 days, and start and end within 31 days" & ControlChars.CrLf & _
-                "of the assessment period. Until then the Display Energy Certificate, Technical Table and XML for Lodgement are prohibited."
-            Button_Next.Enabled = True
+            ShowCheck(Label11, Button_Next, "Data Quality Warning! Each measurement period must be 365 days to within 31 days, and start and end within 31 days" & ControlChars.CrLf & _
+                "of the assessment period. Until then the Display Energy Certificate, Technical Table and XML for Lodgement are prohibited.", True)
         Else
-            Label11.ForeColor = System.Drawing.Color.Black
-            Label11.Text = ""
-            Button_Next.Enabled = True
+            ShowCheck(Label11, Button_Next, "", True)
         End If
     End Sub
 
