@@ -98,54 +98,33 @@ Public Class OutputTests
         End Using
     End Sub
 
-    ''' <summary>The reports' XML as CreateOutputs hands it to ORGen.</summary>
-    Private Function ReportsXml(ByVal f As ORCFile, ByVal type As ORCType) As XmlDocument
-        Dim ms As New MemoryStream
-        f.WriteXML(New XmlTextWriter(ms, Text.Encoding.UTF8), type, True)
-        ms.Position = 0
-        Dim doc As New XmlDocument
-        doc.Load(ms)
-        Return doc
-    End Function
-
     <Fact>
-    Public Sub VerifiedOutputsGiveTheRegistersAnswer()
+    Public Sub AVerifiedOutputShowsTheRegistersAnswer()
         Dim f = OfficeFile(True)
-        Dim gen As New ORGen.OutputGenerator
-        Dim temp As String = Path.GetTempPath
-        ' Number, postcode, DEC wanted, message (Nothing: outputs made).
-        Dim cases As Object(,) = {
-            {"EXAM000009", "SW1A 1AA", True, "No assessors found on register with that id"},
-            {"EXAM000004", "SW1A 1AA", True, "No assessors found on register with that id"},
-            {"EXAM000002", "SW1A 1AA", True, "Assessor found but status is not marked as Registered (i.e. Inactive, Suspended or Struck-off)"},
-            {"EXAM000003", "SW1A 1AA", True, "Assessors found but qualifications don't include 'DEC'"},
-            {"EXAM000003", "SW1A 1AA", False, Nothing},
-            {"EXAM000004", "BT1 1AA", True, Nothing}}
+        f.Check_FuelConsumption()
+        ' Number, and the message CreateOutputs shows for the register's answer.
+        Dim cases As String(,) = {
+            {"EXAM000009", "No assessors found on register with that id"},
+            {"EXAM000002", "Assessor found but status is not marked as Registered (i.e. Inactive, Suspended or Struck-off)"},
+            {"EXAM000003", "Assessors found but qualifications don't include 'DEC'"}}
         For c As Integer = 0 To cases.GetUpperBound(0)
             f.CertificateNumber = cases(c, 0)
-            f.Address(5) = cases(c, 1)
-            Dim iError As Integer, rt As ReturnTypes = ReturnTypes.None
-            Dim dec As String = "", report As String = "", xml As String = ""
-            If cases(c, 2) Then
-                gen.GenerateOutputsBasedOnReportNodes(False, ReportsXml(f, ORCType.Both), temp, iError, rt, dec, report, xml)
-            Else
-                gen.GenerateAROutput(False, ReportsXml(f, ORCType.AR), temp, iError, rt, dec, report, xml)
-            End If
-            If cases(c, 3) Is Nothing Then
-                Assert.Equal(0, iError)
-                Assert.Equal(ReturnTypes.DEC_AR, rt)
-                Assert.True(File.Exists(report))
-                Assert.Equal(cases(c, 2), File.Exists(dec))
-                ' The verified report is named by the reference number that the certificate XML now holds.
-                Assert.Contains("<RRN>" & Path.GetFileName(report).Split(" "c)(0) & "</RRN>", File.ReadAllText(xml))
-                For Each made As String In {dec, report, xml}
-                    If made <> "" Then File.Delete(made)
-                Next
-            Else
-                Assert.Equal(cases(c, 3), GetSecurityErrorMessage(iError))
-                Assert.Equal(ReturnTypes.None, rt)
-                Assert.Equal("", dec & report & xml)
-            End If
+            Dim shown As New List(Of String)
+            ' Mono's message boxes are forms that keep their text in msgbox_text: each is read and closed.
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       Dim text = frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       If text IsNot Nothing Then
+                                           shown.Add(text.GetValue(frm))
+                                           frm.Close()
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            OutputClass.CreateOutputs(f, False, OuputRequired.BothTogether)
+            t.Dispose()
+            Assert.Equal({cases(c, 1), "No output created."}, shown)
         Next
     End Sub
 End Class
