@@ -205,7 +205,7 @@ Partial Friend Class ORCFile
     ''' of the assessment start and end.
     ''' </summary>
     Private Sub Check_OSRGeneration()
-        If OSRName Is Nothing OrElse DataIsNothing(OSRName, OSRStartDate, OSREndDate _
+        If DataIsNothing(OSRName, OSRStartDate, OSREndDate _
                          , OSRGeneration) Then
             m_OSRGeneration = True
             Exit Sub
