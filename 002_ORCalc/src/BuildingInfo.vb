@@ -10,12 +10,6 @@ Public Class BuildingInfo
     Inherits MyForm
 
     Public Event PageNowValid(ByVal prop As String, ByVal complete As Boolean)
-    Dim m_PageValid As Boolean = False
-
-    Private Sub REvent(ByVal complete As Boolean)
-        RaiseEvent PageNowValid("BuildingInfo", complete)
-        m_PageValid = complete
-    End Sub
 
     ''' <summary>
     ''' True until UpdateData has filled the controls, so their change events write nothing back
@@ -50,7 +44,7 @@ Public Class BuildingInfo
     ''' </summary>
     Private Sub CheckControls()
         DataUpload()
-        REvent(True)
+        RaiseEvent PageNowValid("BuildingInfo", True)
         Button_Next.Enabled = ActiveFile.p_BuildingInfo
     End Sub
 

@@ -9,12 +9,6 @@ Public Class advrep1
     Inherits MyForm
 
     Public Event PageNowValid(ByVal prop As String, ByVal complete As Boolean)
-    Dim m_PageValid As Boolean = False
-
-    Private Sub REvent(ByVal complete As Boolean)
-        RaiseEvent PageNowValid("ARQuestion", complete)
-        m_PageValid = complete
-    End Sub
 
     ''' <summary>
     ''' True until UpdateData has selected the saved answers, so SelectID is not rewritten from
@@ -63,7 +57,7 @@ Public Class advrep1
     ''' </summary>
     Private Sub CheckControls()
         DataUpload()
-        REvent(True)
+        RaiseEvent PageNowValid("ARQuestion", True)
         Button_Next.Enabled = ActiveFile.p_ARQuestion
     End Sub
 
