@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The four DEC pages through their Load (UpdateData from the file), edits (DataUpload and the
 ''' file's check), and the Missingbenchmark swap.
@@ -96,13 +94,7 @@ Public Class DECPageTests
             Assert.True(pg.Button_Next.Enabled)
         End Using
 
-        Dim orc = Path.Combine(Path.GetTempPath(), "dec-page-tests.orc")
-        Using w As New XmlTextWriter(orc, System.Text.Encoding.UTF8)
-            f.WriteXML(w, Outputs.ORCType.Dec, False)
-        End Using
-        Dim g = NewFile(False, False)
-        Assert.True(g.ReadXML(orc))
-        File.Delete(orc)
+        Reopened(Outputs.ORCType.Dec)
         Using pg As New decpg6_Fuel_Consumption
             pg.Show()
             Assert.Equal({"110000", "01/01/2023", "31/12/2023"}, {pg.FuelDataEntry2.TextBoxText, pg.FuelDataEntry2.MaskedTextBox1Text, pg.FuelDataEntry2.MaskedTextBox2Text})

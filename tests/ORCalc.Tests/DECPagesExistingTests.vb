@@ -7,11 +7,6 @@ Imports System.IO
 Public Class DECPagesExistingTests
     Implements IDisposable
 
-    Public Sub New()
-        ' The pages' date boxes are dd/MM/yyyy, as in the UK.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
-    End Sub
-
     ''' <summary>
     ''' The main window is closed after each test, so none of its controls is left for the
     ''' finalizer when the test domain unloads (Mono's X11 driver fails there); Start makes a new one.
@@ -37,28 +32,6 @@ Public Class DECPagesExistingTests
         Return f
     End Function
 
-    ''' <summary>The page made and shown as MDIChangePage shows it.</summary>
-    Private Shared Function Shown(Of T As {MyForm, New})() As T
-        GV.LoadNow = 1
-        Dim page As New T
-        page.Show()
-        GV.LoadNow = 0
-        Return page
-    End Function
-
-    ''' <summary>ActiveFile saved as the program saves it and read back as LoadORC reads it.</summary>
-    Private Shared Function Reopened() As ORCFile
-        Dim file = Path.GetTempFileName()
-        Dim w As New XmlTextWriter(file, Text.Encoding.UTF8)
-        ActiveFile.WriteXML(w, Outputs.ORCType.Dec, False)
-        w.Close()
-        ActiveFile = New ORCFile(SV, GV)
-        AddHandler ActiveFile.CheckMyPropertiesNow, AddressOf MenuUpdate
-        Assert.True(ActiveFile.ReadXML(file))
-        IO.File.Delete(file)
-        Return ActiveFile
-    End Function
-
     <Fact>
     Public Sub FloorAreaPageShowsAreasAndSavesTheTUFA()
         Dim f = DecFile()
@@ -75,7 +48,7 @@ Public Class DECPagesExistingTests
         Assert.Equal(1200D, f.TUFA)
         ' Over 1000 m² a DEC is valid for a year, to the day before.
         Assert.Equal(#3/31/2025#, f.ValidUntil.Value)
-        f = Reopened()
+        f = Reopened(Outputs.ORCType.Dec)
         f.CheckForData(Nothing, True)
         Assert.True(f.p_FloorAreas)
         Using page = Shown(Of decpg2_Floor_Area)()
@@ -132,7 +105,7 @@ Public Class DECPagesExistingTests
 
         f.HavePrev1 = True : f.NominatedDate(1) = #4/1/2023# : f.PreviousOR(0) = 85 : f.PreviousORMM(0) = 4 : f.PreviousORYYYY(0) = 2023
         f.EnergyRating(1) = 85 : f.ElectricityCO2(1) = 40.5D : f.HeatingCO2(1) = 20 : f.RenewablesCO2(1) = 1
-        f = Reopened()
+        f = Reopened(Outputs.ORCType.Dec)
         Using page = Shown(Of decpg3_Previous_OR)()
             Assert.Equal({"85", "4", "2023", "40.50"}, {page.TextBox_Previous_OR1.Text, page.TextBox_Previous_OR1_Month.Text, page.TextBox_Previous_OR1_Year.Text, page.TextBox_Previous_OR1_ElecCO2.Text})
             Assert.True(page.PY1Clear.Enabled And page.PY2Import.Enabled)
@@ -191,7 +164,7 @@ Public Class DECPagesExistingTests
             Assert.True(page.Button_Next.Enabled)
             page.DataUpload()
         End Using
-        f = Reopened()
+        f = Reopened(Outputs.ORCType.Dec)
         f.CheckForData(Nothing, True)
         Assert.True(f.p_ElecHeat)
         Using page = Shown(Of decpg5_Electric_Heating)()
@@ -227,7 +200,7 @@ Public Class DECPagesExistingTests
         End Using
         Assert.Equal(7300D, f.Sp1Consumption(1).Value)
         Assert.Null(f.Sp2Consumption(3))
-        f = Reopened()
+        f = Reopened(Outputs.ORCType.Dec)
         f.CheckForData(Nothing, True)
         Assert.True(f.p_SepConsumption)
         Using page = Shown(Of decpg7_Separables)()
@@ -258,7 +231,7 @@ Public Class DECPagesExistingTests
         End Using
         Assert.Equal({"Solar PV", "Solar thermal"}, f.OSRName)
         Assert.Equal(New Integer?() {0, 0}, f.OSRType)
-        f = Reopened()
+        f = Reopened(Outputs.ORCType.Dec)
         f.CheckForData(Nothing, True)
         Assert.True(f.p_OSRGeneration)
         Using page = Shown(Of decpg8_OnSite_Renewables)()
@@ -285,7 +258,7 @@ Public Class DECPagesExistingTests
             Assert.Equal({"1.00", "0.35"}, {page.TextBox_DistrictHeating_CO2.Text, page.TextBox_SmokelessFuel_CO2_D.Text})
             page.DataUpload()
         End Using
-        f = Reopened()
+        f = Reopened(Outputs.ORCType.Dec)
         f.CheckForData(Nothing, True)
         Assert.True(f.p_CO2Factors)
         Using page = Shown(Of decpg9_CO2)()

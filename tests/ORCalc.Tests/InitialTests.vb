@@ -1,16 +1,10 @@
 Imports System.ComponentModel
-Imports System.Globalization
 Imports System.Reflection
 
 Public Class InitialTests
     Implements IDisposable
 
     Private Page As Initial
-
-    Public Sub New()
-        ' The page's date boxes are day/month/year.
-        CultureInfo.CurrentCulture = New CultureInfo("en-GB")
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Page IsNot Nothing Then Page.Dispose()
@@ -39,16 +33,6 @@ Public Class InitialTests
         Return f
     End Function
 
-    ''' <summary>The page made and shown as MDIChangePage makes it.</summary>
-    Private Function ShowPage() As Initial
-        GV.LoadNow = 1
-        Page = New Initial
-        SV.meForm = Page
-        Page.Show()
-        GV.LoadNow = 0
-        Return Page
-    End Function
-
     Private Shared Sub Validate(ByVal c As Control)
         GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New CancelEventArgs})
     End Sub
@@ -56,7 +40,8 @@ Public Class InitialTests
     <Fact>
     Public Sub RoundTripThroughActiveFileWithTheCertificateNumberSplitAndRebuilt()
         Dim f = CompleteFile()
-        Dim p = ShowPage()
+        Page = Shown(Of Initial)()
+        Dim p = Page
         Assert.Equal("EXAM", p.ComboBox_SchemeCode.Text)
         Assert.Equal("000001", p.MaskedTextBox_EAnumber.Text)
         Assert.Equal("Example Scheme", p.TextBox_Scheme.Text)
@@ -87,7 +72,8 @@ Public Class InitialTests
     <Fact>
     Public Sub UPRNGainsItsPrefixWhenShortAndIsRefusedWhenLongWithoutMarker()
         Dim f = CompleteFile()
-        Dim p = ShowPage()
+        Page = Shown(Of Initial)()
+        Dim p = Page
         Assert.Equal("UPRN-12345", p.MaskedTextBox_UPRN.Text)
         Assert.Equal("UPRN-12345", f.UPRN)
 
@@ -105,7 +91,8 @@ Public Class InitialTests
     Public Sub BadPostcodeAndIncompleteInsuranceHoldThePage()
         Dim f = CompleteFile()
         f.Address(5) = "ZZ1 1ZZ"
-        Dim p = ShowPage()
+        Page = Shown(Of Initial)()
+        Dim p = Page
         Assert.False(p.Button_Next.Enabled)
         Assert.False(p.MaskedTextBox_UPRN.Enabled)
         p.MaskedTextBox_PostCode.Text = "SW1A"

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class RoundTripTests
     ''' <summary>The fields the pages fill, compared before saving and after reopening.</summary>
     Private ReadOnly Names As String() = ("Status LanguageCode CertificateNumber EAName AccreditationSchemeName TradingAddress TradingName EAStatus " &
@@ -58,18 +56,6 @@ Public Class RoundTripTests
         Return f
     End Function
 
-    ''' <summary>The file saved as the program saves it and read into a new ORCFile.</summary>
-    Private Function Reopened(ByVal f As ORCFile) As ORCFile
-        Dim file = Path.GetTempFileName()
-        Dim w As New XmlTextWriter(file, Text.Encoding.UTF8)
-        f.WriteXML(w, Outputs.ORCType.Both, False)
-        w.Close()
-        Dim g As New ORCFile(SV, GV)
-        Assert.True(g.ReadXML(file))
-        IO.File.Delete(file)
-        Return g
-    End Function
-
     Private Function Values(ByVal f As ORCFile) As List(Of String)
         Dim l = Names.Select(Function(n) n & "=" & Show(GetType(ORCFile).GetField(n).GetValue(f))).ToList()
         For i = 9 To 11
@@ -88,7 +74,7 @@ Public Class RoundTripTests
     Public Sub DecAndArFileSavedAndReopenedKeepsEveryField()
         Dim f = Filled()
         Assert.True(f.p_ACSurvey)
-        Assert.Equal(Values(f), Values(Reopened(f)))
+        Assert.Equal(Values(f), Values(Reopened(Outputs.ORCType.Both)))
     End Sub
 
     <Fact>
@@ -96,7 +82,7 @@ Public Class RoundTripTests
         Dim f = Filled()
         f.DECStatus = 2
         f.FuelConsumption(0) = Nothing
-        Assert.Null(Reopened(f).FuelConsumption(0))
+        Assert.Null(Reopened(Outputs.ORCType.Both).FuelConsumption(0))
         Dim doc As New XmlDocument
         doc.LoadXml("<Report><Report-Header/></Report>")
         f.XPathXML_Header(Nothing, doc.DocumentElement, Nothing, Nothing)

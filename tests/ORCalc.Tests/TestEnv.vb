@@ -27,4 +27,26 @@ Module TestEnv
         ActiveFile.ARCheck = ar
         Return ActiveFile
     End Function
+
+    ''' <summary>The page made and shown as MDIChangePage shows it.</summary>
+    Public Function Shown(Of T As {MyForm, New})() As T
+        GV.LoadNow = 1
+        Dim page As New T
+        page.Show()
+        GV.LoadNow = 0
+        Return page
+    End Function
+
+    ''' <summary>ActiveFile saved as the program saves it and read back as LoadORC reads it.</summary>
+    Public Function Reopened(ByVal ReportType As Outputs.ORCType) As ORCFile
+        Dim file = Path.GetTempFileName()
+        Dim w As New XmlTextWriter(file, Text.Encoding.UTF8)
+        ActiveFile.WriteXML(w, ReportType, False)
+        w.Close()
+        ActiveFile = New ORCFile(SV, GV)
+        AddHandler ActiveFile.CheckMyPropertiesNow, AddressOf MenuUpdate
+        Assert.True(ActiveFile.ReadXML(file))
+        IO.File.Delete(file)
+        Return ActiveFile
+    End Function
 End Module
