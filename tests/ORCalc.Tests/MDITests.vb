@@ -72,7 +72,7 @@ Public Class MDITests
     End Sub
 
     <Fact>
-    Public Sub FileOnTheCommandLineOpensAtTheStart()
+    Public Sub FileOnTheCommandLineOpensAtTheStartAndSaves()
         Start()
         Dim orc = BothReportsFile()
         MDI.Dispose()
@@ -82,6 +82,12 @@ Public Class MDITests
         Application.DoEvents()
         Assert.Equal({orc, "E1"}, {ActiveFile.SavedFilePath, ORC_MDI_Pages.CurrentForm})
         Assert.Equal("Fit TRVs", ActiveFile.LowRecs(0))
+        ' Saved as File > Save saves it, with E1 open, and opened again.
+        Dim saved = Path.Combine(Path.GetTempPath(), "mdi-tests-saved.orc")
+        ActiveFile.LowRecs(0) = "Fit timers"
+        Assert.True(ActiveFile.SaveFunction(saved))
+        Assert.True(LoadORC(saved, True))
+        Assert.Equal({saved, "Fit timers"}, {ActiveFile.SavedFilePath, ActiveFile.LowRecs(0)})
     End Sub
 
     <Fact>
