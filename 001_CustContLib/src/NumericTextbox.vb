@@ -19,6 +19,7 @@ Public Class NumericTextbox
         ' Reading tb.Handle creates the window if needed; from here on every message for the
         ' textbox passes through WndProc below.
         AssignHandle(tb.Handle)
+        AddHandler tb.KeyDown, AddressOf tb_KeyDown
 
         Me.isInt = isInt
         Me.AllowNegative = AllowNegative
@@ -80,5 +81,14 @@ Public Class NumericTextbox
 
         'Pass the message to the inherited method
         MyBase.WndProc(m)
+    End Sub
+
+    ' Under Mono the TextBox pastes Ctrl+V and Shift+Insert from its own key handling, with no
+    ' WM_PASTE, so those keys go through the WM_PASTE check above before it sees them.
+    Private Sub tb_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If (e.Control And e.KeyCode = Keys.V) Or (e.Shift And e.KeyCode = Keys.Insert) Then
+            WndProc(Message.Create(tb.Handle, WM_PASTE, IntPtr.Zero, IntPtr.Zero))
+            e.SuppressKeyPress = True
+        End If
     End Sub
 End Class

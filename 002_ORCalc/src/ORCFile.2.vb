@@ -316,6 +316,7 @@ Partial Friend Class ORCFile
                     Exit For
                 Else
                     m_OccCorrect = DataNotNothing(OccupancyLevel(i), TotalEquivalent(i))
+                    If Not m_OccCorrect Then Exit For
                 End If
             ElseIf OccupancyLevel(i) = "Standard Occupancy" Then
                 m_OccCorrect = True

@@ -369,9 +369,6 @@ Partial Friend Class ORCFile
         If DataCount(0) And DataCount(1) And DataCount(2) And DataCount(3) And DataCount(4) And DataCount(5) And DataCount(6) And DataCount(7) Then
             m_ARQuestion = True
             m_ARSelect = True
-            ' This also sets the carbon flag, which Check_ARCarbon may then overwrite depending on
-            ' call order.
-            m_ARCarbon = True
         End If
     End Sub
     Private Sub Check_ARCarbon()

@@ -80,16 +80,21 @@ Public Class ARPageTests
     Public Sub ARCarbonNeedsAnImpactForEachRecommendation()
         Dim f = NewFile(False, True)
         f.SelectID = AllAnswered()
-        f.LowRecs = {"Fit thermostatic radiator valves."}
-        f.LowCode = {"R001"}
+        f.LowRecs = {"Fit thermostatic radiator valves.", "Fit occupancy sensors to the lighting."}
+        f.LowCode = {"R001", "R004"}
         Using page As New ARCarbon
             page.Show()
-            Assert.Equal({""}, f.LowImpact)
+            Assert.Equal({"", ""}, f.LowImpact)
             Assert.False(page.Button_Next.Enabled)
             f.CheckForData(Nothing, True)
             Assert.False(f.p_ARCarbon)
 
-            CType(page.TLP_Low.Controls.Find("Combobox_LC0", True)(0), ComboBox).SelectedItem = "MEDIUM"
+            Dim rate = Sub(n As Integer) CType(page.TLP_Low.Controls.Find("Combobox_LC" & n, True)(0), ComboBox).SelectedItem = "MEDIUM"
+            rate(0)
+            Assert.False(f.p_ARCarbon)
+            Assert.False(page.Button_Next.Enabled)
+            rate(1)
+            Assert.True(f.p_ARCarbon)
             page.TextBox1.Text = "Draught-proof the doors."
             page.DataUpload()
             Assert.Equal("MEDIUM", f.LowImpact(0))

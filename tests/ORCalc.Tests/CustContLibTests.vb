@@ -80,6 +80,25 @@ Public Class CustContLibTests
     End Sub
 
     <Fact>
+    Public Sub CtrlVKeyPressGoesThroughThePasteCheck()
+        ' A real key press from the X server, which Mono's TextBox pastes from without WM_PASTE.
+        Using f As New Form
+            Dim tb As New TextBox
+            f.Controls.Add(tb)
+            f.Show() : f.Activate() : tb.Focus()
+            Dim nt As New NumericTextbox(tb)
+            Dim press = Function(text As String) As String
+                            Clipboard.SetText(text)
+                            Process.Start("xdotool", "windowfocus --sync " & f.Handle.ToInt64 & " key ctrl+v").WaitForExit()
+                            For i = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+                            Return tb.Text
+                        End Function
+            Assert.Equal("1234", press("1,234"))
+            Assert.Equal("1234", press("abc"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StateButtonImageFollowsEnabled()
         Using b As New StateButton, img1 As New Bitmap(4, 4), img2 As New Bitmap(4, 4)
             b.DefaultImgage = img1 : b.DisabledImage = img2

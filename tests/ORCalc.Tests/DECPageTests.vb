@@ -72,6 +72,12 @@ Public Class DECPageTests
             pg.ComboBox_Occ2.SelectedItem = "Standard Occupancy"
             Assert.Null(f.TotalEquivalent(1))
             Assert.True(f.p_OccCorrect)
+
+            ' Blank extended hours are refused on any row, also before a standard one.
+            pg.ComboBox_Occ1.SelectedItem = "Extended Occupancy"
+            Assert.Null(f.TotalEquivalent(0))
+            Assert.False(f.p_OccCorrect)
+            Assert.False(pg.Button_Next.Enabled)
         End Using
     End Sub
 
