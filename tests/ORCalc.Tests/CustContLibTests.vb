@@ -85,7 +85,7 @@ Public Class CustContLibTests
         Using f As New Form
             Dim tb As New TextBox
             f.Controls.Add(tb)
-            f.Show() : f.Activate() : tb.Focus()
+            f.Show() : tb.Focus()
             Dim nt As New NumericTextbox(tb)
             Dim press = Function(text As String) As String
                             Clipboard.SetText(text)
