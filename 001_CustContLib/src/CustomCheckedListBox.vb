@@ -86,6 +86,7 @@ Public Class CustomCheckedListBox
     Protected Overrides Sub OnDrawItem(e As System.Windows.Forms.DrawItemEventArgs)
         Const CheckBoxSize As Integer = 15
         ' Items must be DataRowView rows with a CHECKED column.
+        If e.Index < 0 Then Return
         Dim _Item As DataRowView = Me.Items.Item(e.Index)
 
         ' DBNull or the exact text "False" count as unchecked, and any other value counts as
@@ -112,10 +113,10 @@ Public Class CustomCheckedListBox
         ' The fill and text start after the check box column, so the box is never painted over.
         rect.X = rect.X + CheckBoxSize
 
-        ' Y is rebuilt from the recorded heights of earlier rows rather than taken from e.Bounds.
-        ' For example, index 3 with three 15 px rows above gets Y = 45.
+        ' Y is rebuilt from the recorded heights of earlier visible rows rather than taken from e.Bounds.
+        ' For example, index 3 with three 15 px rows between it and the top visible row gets Y = 45.
         rect.Y = 0
-        For i As Integer = 0 To e.Index - 1
+        For i As Integer = Me.TopIndex To e.Index - 1
 
             rect.Y += _heights(i)
         Next
@@ -171,10 +172,11 @@ Public Class CustomCheckedListBox
                 text = Me.GetItemText(Me.Items(e.Index))
             End If
 
-            Dim sf As New StringFormat
-            sf.LineAlignment = StringAlignment.Center
-            rect.Inflate(-3, 0)
-            e.Graphics.DrawString(text, Me.Font, foreBrush, rect, sf)
+            Using sf As New StringFormat
+                sf.LineAlignment = StringAlignment.Center
+                rect.Inflate(-3, 0)
+                e.Graphics.DrawString(text, Me.Font, foreBrush, rect, sf)
+            End Using
         End Using
 
         If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
