@@ -242,6 +242,7 @@ Partial Class ARCarbon
         '
         'TLP_High
         '
+        Me.TLP_High.AutoScroll = True
         Me.TLP_High.AutoSize = True
         Me.TLP_High.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
         Me.TLP_High.Location = New System.Drawing.Point(6, 29)
