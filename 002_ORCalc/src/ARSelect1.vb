@@ -148,6 +148,7 @@ Public Class ARSelect1
                     TempArr(i) = ImpactArr(ArrCount)
                     ArrCount += 1
                 Next i
+                If index = TempArr.Length Then Path = ImpactArr(index)
             Else
                 For i As Integer = 0 To TempArr.Length - 1
                     If i = index Then
@@ -458,6 +459,7 @@ Public Class ARSelect1
 #Region "Drag and Drop"
 
     Private DragStarted As Boolean = False
+    Private DragSource As ListBox
     Private FromLower As Boolean
     Private ToLower As Boolean
 
@@ -467,6 +469,7 @@ Public Class ARSelect1
         If ix <> -1 Then
             FromLower = False
             DragStarted = True
+            DragSource = lb
 
             ' The item index travels as text. DoDragDrop does not return until the drop has
             ' finished.
@@ -480,6 +483,7 @@ Public Class ARSelect1
         If ix <> -1 Then
             FromLower = True
             DragStarted = True
+            DragSource = lb
             lb.DoDragDrop(ix.ToString(), DragDropEffects.Move)
         End If
     End Sub
@@ -517,6 +521,7 @@ Public Class ARSelect1
         DragStarted = False
 
         Dim lbDrop As ListBox = CType(sender, ListBox)
+        If DragSource IsNot lbDrop AndAlso DragSource IsNot lbDrop.Tag Then Return
         ' Only additions from the lower list are checked against the cap. A reorder within the
         ' upper list leaves the count unchanged.
         If FromLower Then
@@ -574,6 +579,7 @@ Public Class ARSelect1
         If Not DragStarted Then Return
         DragStarted = False
         Dim lbDrop As ListBox = CType(sender, ListBox)
+        If DragSource IsNot lbDrop AndAlso DragSource IsNot lbDrop.Tag Then Return
         ToLower = True
         If e.Data.GetDataPresent(DataFormats.Text) Then
             If Not FromLower Then
