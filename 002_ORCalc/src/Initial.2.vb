@@ -170,7 +170,7 @@ Partial Public Class Initial
             If ActiveFile.HVACSystem = "Other" And ActiveFile.OtherHVACSystem <> "" Then control_count(14) = True : TextBox_Other_HVAC.Text = ActiveFile.OtherHVACSystem
         End If
         If ActiveFile.DECCheck Then
-            If ActiveFile.MainHeatingFuel IsNot Nothing Then ComboBox_Main_Heat_Fuel.SelectedItem = ActiveFile.MainHeatingFuel : control_count(15) = True
+            If ActiveFile.MainHeatingFuel <> "" Then ComboBox_Main_Heat_Fuel.SelectedItem = ActiveFile.MainHeatingFuel : control_count(15) = True
             If ActiveFile.MainHeatingFuel <> "" Then
                 If ComboBox_Main_Heat_Fuel.SelectedIndex <> -1 Then
                     ' Fuel dates are indexed by the combo position, so FuelStartDate and
