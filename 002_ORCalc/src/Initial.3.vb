@@ -61,8 +61,8 @@ Partial Public Class Initial
             ' so the earlier date stays.
             If MaskedTextBox1.Text <> "" And MaskedTextBox1.Text <> "00/00/0000" Then ActiveFile.INSEffective = CDate(MaskedTextBox1.Text)
             If MaskedTextBox2.Text <> "" And MaskedTextBox2.Text <> "00/00/0000" Then ActiveFile.INSExpiry = CDate(MaskedTextBox2.Text)
-            ' Blank means a limit of 0. Non-numeric text makes CDec throw.
-            If TextBox_PI_Limit.Text <> "" Then ActiveFile.INSPILimit = CDec(TextBox_PI_Limit.Text) Else ActiveFile.INSPILimit = 0
+            ' Blank or non-numeric text means a limit of 0.
+            If TextBox_PI_Limit.Text <> "" AndAlso IsNumeric(TextBox_PI_Limit.Text) Then ActiveFile.INSPILimit = CDec(TextBox_PI_Limit.Text) Else ActiveFile.INSPILimit = 0
         End If
         ActiveFile.Address(0) = TextBox_Address_Line1.Text
         ActiveFile.Address(1) = TextBox_Address_Line2.Text
@@ -126,12 +126,12 @@ Partial Public Class Initial
         ActiveFile.EAStatus = "Registered"
         If ComboBox_Country.SelectedIndex > -1 Then ActiveFile.CountryAnalysis = ComboBox_Country.SelectedItem.countries
         ActiveFile.CountryCode = ComboBox_Country.SelectedValue
-        ' Asset-rating-only sets status 2 and always enables the 95% statement. A blank or "-"
-        ' rating leaves the stored rating as it was.
+        ' Asset-rating-only sets status 2 and always enables the 95% statement. A blank, "-" or
+        ' non-numeric rating leaves the stored rating as it was.
         If rbTypeAROnly.Checked Then
             ActiveFile.DECStatus = 2 ' we can be sure that this is the status at this point but ensuring it is set will ensure changes in the logic where it is set and then careless modification of this class do not cause a bug [kb159]
             ActiveFile.OutputEnabled_NinetyFiveStatement = True
-            If TextBox_EPC.Text <> "" And TextBox_EPC.Text <> "-" Then ActiveFile.PreviousAssetRating = CInt(TextBox_EPC.Text)
+            If TextBox_EPC.Text <> "" And TextBox_EPC.Text <> "-" AndAlso IsNumeric(TextBox_EPC.Text) Then ActiveFile.PreviousAssetRating = CInt(TextBox_EPC.Text)
         Else
             'should set the status to the previous value prior to setting advice only in case this process is reversed or the status was "saved in db" as going to this page
             'would has set the status to advice, even if already in is in the database.
@@ -141,8 +141,8 @@ Partial Public Class Initial
                 ActiveFile.DECStatus = 0
             End If
             ActiveFile.OutputEnabled_NinetyFiveStatement = chkNinetyFivePercent.Checked
-            ' In a full certificate, a blank or "-" rating clears any stored rating.
-            If TextBox_EPC.Text = "-" Or TextBox_EPC.Text = "" Then ActiveFile.PreviousAssetRating = Nothing Else ActiveFile.PreviousAssetRating = CInt(TextBox_EPC.Text)
+            ' In a full certificate, a blank, "-" or non-numeric rating clears any stored rating.
+            If TextBox_EPC.Text = "-" Or TextBox_EPC.Text = "" OrElse Not IsNumeric(TextBox_EPC.Text) Then ActiveFile.PreviousAssetRating = Nothing Else ActiveFile.PreviousAssetRating = CInt(TextBox_EPC.Text)
         End If
 
 
@@ -172,7 +172,7 @@ Partial Public Class Initial
         If rbTypeAROnly.Checked And TextBox_EPC.Text = "" Then
             Label_Comment.Text = "Please enter a valid EPC rating."
             Label_Comment.ForeColor = Color.Red
-        Else
+        ElseIf control_count(21) Then
             Label_Comment.Text = ""
             Label_Comment.ForeColor = Color.Black
         End If
