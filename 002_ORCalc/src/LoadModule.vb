@@ -126,7 +126,7 @@ Module LoadModule
 
     ''' <summary>
     ''' Lets the user pick a CIP XML file and keeps it only if it passes the checks. Returns True
-    ''' for an accepted file, or on Cancel when a path was already stored.
+    ''' for an accepted file, or on Cancel when the stored path points to an existing file.
     ''' </summary>
     Friend Function CIPSetupFile() As Boolean
         'runs the sub components of cip setup
@@ -246,11 +246,11 @@ Module LoadModule
 
         ElseIf dlgResult = DialogResult.Cancel Then
             'wasnt changing file
-            If My.Settings.storedCIPstr <> "" Then
-                'only set result to true if the stored CIP string exists
+            If File.Exists(My.Settings.storedCIPstr) Then
+                'only set result to true if the stored CIP file exists
                 result = True
             End If
-            'If DialogResult = Cancel & storedCIP = "") then keep result as false
+            'If DialogResult = Cancel & the stored CIP file is missing then keep result as false
         End If
         allowmdidrop = True
         Return result
