@@ -282,7 +282,7 @@ Module Module1
     ''' </summary>
     Friend Function DecimalSafeAdd(ByRef decTotal As Decimal, ByVal decIn As Decimal) As Boolean
         ' Returns: <True> on success, <False> on overflow
-        If decIn >= Decimal.MaxValue - decTotal Then
+        If decTotal >= 0 AndAlso decIn >= Decimal.MaxValue - decTotal Then
             ' We would overflow, so return MaxValue and signify failure
             decTotal = Decimal.MaxValue
             Return False
