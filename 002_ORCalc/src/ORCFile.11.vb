@@ -10,7 +10,8 @@ Partial Class ORCFile
       Dim OSRString As String = Nothing
       Dim wrkFile As ORCFile
       wrkFile = LoadModule.ActiveFile
-      Dim temp, temp2, temp3, temp4 As Integer
+      Dim temp, temp2, temp3 As Integer
+      Dim temp4 As Double
       Dim l, u As Integer
 
       ' Yearly consumption must be recalculated first, because the fuel ranking below reads
@@ -117,8 +118,8 @@ Partial Class ORCFile
          temp2 = -1
          temp3 = -1
          temp4 = 0
-         Dim temp6 As Integer = 0
-         Dim temp7 As Integer = 0
+         Dim temp6 As Double = 0
+         Dim temp7 As Double = 0
 
          'creates list of fuels for calculating service names 
 
@@ -126,9 +127,8 @@ Partial Class ORCFile
             ' Strict greater-than means a tie keeps the lower fuel index, and a fuel with zero or
             ' negative yearly use is never picked because the running maximum starts at 0.
             If wrkFile.YearConsumption(l) > temp4 Then
-               ' CInt rounds to a whole kWh before the next comparison, so 10.4 is stored as 10.
-               ' Yearly use above 2,147,483,647 kWh makes CInt throw an OverflowException.
-               temp4 = CInt(wrkFile.YearConsumption(l).Value)
+               ' The running maximum keeps the full yearly use for the next comparison.
+               temp4 = CDbl(wrkFile.YearConsumption(l).Value)
                temp = l
             End If
          Next
@@ -137,7 +137,7 @@ Partial Class ORCFile
             ' This second pass skips the top fuel. If no fuel was picked in the first pass, every
             ' value is at most 0 and nothing is picked here either.
             If wrkFile.YearConsumption(l) > temp6 AndAlso l <> temp Then
-               temp6 = CInt(wrkFile.YearConsumption(l).Value)
+               temp6 = CDbl(wrkFile.YearConsumption(l).Value)
                temp2 = l
             End If
          Next
@@ -146,7 +146,7 @@ Partial Class ORCFile
             ' This third pass skips the first two picks. Each index stays -1 when fewer than three
             ' fuels have positive yearly use.
             If wrkFile.YearConsumption(l) > temp7 AndAlso l <> temp AndAlso l <> temp2 Then
-               temp7 = CInt(wrkFile.YearConsumption(l).Value)
+               temp7 = CDbl(wrkFile.YearConsumption(l).Value)
                temp3 = l
             End If
          Next
