@@ -177,6 +177,7 @@ Partial Friend Class ORCFile
             End Select
             WriteXMLFooter(writer)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -313,6 +314,7 @@ Partial Friend Class ORCFile
 
             writer.WriteEndElement() 'Report
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
