@@ -59,6 +59,10 @@ Partial Friend Class ORCFile
         EndMonthDayPartOfLDD = Month_EndDate.Day
         EndMonthPartionOfLDD = EndMonthDayPartOfLDD / EndMonthDaysinMonth
         EndMonthVariable = Thermal_EndMonth * EndMonthPartionOfLDD
+        If Month_EndDate.Year = Month_StartDate.Year AndAlso Month_EndDate.Month = Month_StartDate.Month Then
+            EndMonthVariable = Thermal_EndMonth * (Month_EndDate.Day - Month_StartDate.Day + 1) / EndMonthDaysinMonth
+            StartMonthVariable = 0
+        End If
 
         mm = Month_StartDate.Month
         yy = Month_StartDate.Year
@@ -144,6 +148,10 @@ Partial Friend Class ORCFile
         Dim EndMonthDayPartOfLDD_New As String = CStr(Month_EndDate.Day)
         Dim EndMonthPartionOfLDD_New As String = CStr(CDbl(EndMonthDayPartOfLDD_New) / CDbl(Month_EndDaysinMonth_New))
         Dim EndMonthVariable_New As String = CStr(CDbl(LDD_EndMonth_New) * CDbl(EndMonthPartionOfLDD_New))
+        If Month_EndDate.Year = Month_StartDate.Year AndAlso Month_EndDate.Month = Month_StartDate.Month Then
+            EndMonthVariable_New = CStr(CDbl(LDD_EndMonth_New) * (Month_EndDate.Day - Month_StartDate.Day + 1) / CDbl(Month_EndDaysinMonth_New))
+            StartMonthVariable_New = CStr(0)
+        End If
 
         m = Month_StartDate.Month
         y = Month_StartDate.Year
@@ -182,6 +190,10 @@ Partial Friend Class ORCFile
         Dim EndMonthDayPartOfLDD_New_Original As String = CStr(Month_original_EndDate.Day)
         Dim EndMonthPartionOfLDD_New_Original As String = CStr(CDbl(EndMonthDayPartOfLDD_New_Original) / CDbl(Month_EndDaysinMonth_New_Original))
         Dim EndMonthVariable_New_Original As String = CStr(CDbl(LDD_EndMonth_New_Original) * CDbl(EndMonthPartionOfLDD_New_Original))
+        If Month_original_EndDate.Year = Month_original_StartDate.Year AndAlso Month_original_EndDate.Month = Month_original_StartDate.Month Then
+            EndMonthVariable_New_Original = CStr(CDbl(LDD_EndMonth_New_Original) * (Month_original_EndDate.Day - Month_original_StartDate.Day + 1) / CDbl(Month_EndDaysinMonth_New_Original))
+            StartMonthVariable_New_Original = CStr(0)
+        End If
 
         m = Month_original_StartDate.Month
         y = Month_original_StartDate.Year
