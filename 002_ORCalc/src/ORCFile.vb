@@ -500,7 +500,7 @@ Partial Friend Class ORCFile
             End If
         Else
             ' These fields are required when the file is not checked as a DEC.
-            m_InitialInfo = DataNotNothing(TradingName, TradingAddress, AccreditationSchemeName, Address(4), UPRN, BuildingEnvironment)
+            If m_InitialInfo Then m_InitialInfo = DataNotNothing(TradingName, TradingAddress, AccreditationSchemeName, Address(4), UPRN, BuildingEnvironment)
             If m_InitialInfo Then
                 ' The record code must be positive.
                 If DECRPDNum <= 0 Then m_InitialInfo = False
