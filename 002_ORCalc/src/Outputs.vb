@@ -203,8 +203,8 @@ Class Outputter
     ''' <param name="xmlDoc">Optional XmlDocument to be passed into the ORGen (instead of OR File), speeds up process for ARs which would always create a copy of the ORFile XML</param>
     ''' <remarks></remarks>
     Public Sub CreateOutputs(ByVal TheFile As ORCFile, ByVal IsDraft As Boolean, ByVal OutType As OuputRequired, Optional ByVal xmlDoc As Xml.XmlDocument = Nothing)
-        ' An exception anywhere below ends the method with no message, and FinishProgressBar is
-        ' not raised.
+        ' An exception anywhere below ends the method with an error message, and FinishProgressBar
+        ' is still raised.
         Try
             Dim iError As Integer
             ' Sets the bar to 0 to 16 in steps of 1. Each step below (a rebuilt XML document, the
@@ -326,7 +326,7 @@ Class Outputter
                 RenameFileAndViewPDF(TheOutputFile2, "Save Recommendation Report", "Draft Recommendation Report.pdf", "PDF File|*.pdf", TheReturnOutputType, ProcessFileCollection)
             End If
 
-            RenameFileAndViewPDF(strTechTableOutput, "Save Technical Table", "Technical Table.pdf", "PDF File|*.pdf", TheReturnOutputType, ProcessFileCollection)
+            If System.IO.File.Exists(strTechTableOutput) Then RenameFileAndViewPDF(strTechTableOutput, "Save Technical Table", "Technical Table.pdf", "PDF File|*.pdf", TheReturnOutputType, ProcessFileCollection)
 
             'View files
             Try
@@ -345,6 +345,8 @@ Class Outputter
             RaiseEvent SetStatusText("Outputs Complete")
 
         Catch ex As Exception
+            MessageBox.Show("An error occurred generating the outputs: " & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            RaiseEvent FinishProgressBar()
         End Try
     End Sub
 
@@ -366,9 +368,8 @@ Class Outputter
     ''' <remarks></remarks>
     Private Function WriteXMLtoXMLDoc(ByVal TheFile As ORCFile, ByVal TheRegDate As Date, ByVal TheInspDate As Date, ByVal TheReportType As OuputRequired) As Xml.XmlDocument
         ' Serialises the in-memory file, including unsaved edits, into an XmlDocument. Any
-        ' exception returns Nothing, which the caller passes on to the generator as it is. A
-        ' report type other than DEC, AR or both writes nothing, so Load fails and Nothing is
-        ' returned.
+        ' exception is passed on to the caller. A report type other than DEC, AR or both
+        ' writes nothing, so Load fails and the exception is passed on.
         Try
             Dim strXMLMemoryStream As New IO.MemoryStream
             Dim writer As New Xml.XmlTextWriter(strXMLMemoryStream, System.Text.Encoding.UTF8)
@@ -393,7 +394,7 @@ Class Outputter
 
             Return XMLContents
         Catch ex As Exception
-            Return Nothing
+            Throw
         End Try
     End Function
 
