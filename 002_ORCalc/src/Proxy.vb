@@ -9,10 +9,14 @@ Public Class Proxy
         If rbNoConnection.Checked Then SV.WebCS.iProxyMode = 2
         SV.WebCS.BypassLocalProxy = cbByPassLocal.Checked
         SV.WebCS.host = tbHost.Text
-        ' A port of -1 marks a blank or non-numeric entry, and Proxy_Load shows it again as an
-        ' empty box.
+        ' A port of -1 marks a blank, non-numeric or out-of-range entry, and Proxy_Load shows it
+        ' again as an empty box.
         If IsNumeric(tbPort.Text) Then
-            SV.WebCS.port = CInt(tbPort.Text)
+            Try
+                SV.WebCS.port = CInt(tbPort.Text)
+            Catch ex As OverflowException
+                SV.WebCS.port = -1
+            End Try
         Else
             SV.WebCS.port = -1
         End If
@@ -88,6 +92,7 @@ Public Class Proxy
             If MsgBox("Do you want to continue with the following Assessor Number: " & ActiveFile.CertificateNumber, MsgBoxStyle.YesNo, "OR Calculation Software") = MsgBoxResult.Yes Then
                 Dim frm As New frmNoConnection
                 frm.ShowDialog()
+                frm.Dispose()
                 frm = Nothing
                 ' Refreshes the label so it shows the date of the data written by the setup
                 ' dialog.
@@ -104,9 +109,9 @@ Public Class Proxy
         If File.Exists(sDataFilePath) = True Then
             Try
                 Dim fileDateTime As DateTime
-                ' The file's creation time is shown as the last update. If reading it fails, the
+                ' The file's last write time is shown as the last update. If reading it fails, the
                 ' label keeps its previous text.
-                fileDateTime = File.GetCreationTime(sDataFilePath)
+                fileDateTime = File.GetLastWriteTime(sDataFilePath)
                 lblSetup.Text = "Last updated: " & fileDateTime.ToString
             Catch ex As Exception
             End Try
