@@ -142,7 +142,7 @@ Partial Public Class decpg7_Separables
     ''' <summary>
     ''' Revalidates every ticked fuel entry on the page and reports the result through REvent. One
     ''' failing entry is enough to make the page invalid and disable Next. Any exception ends the
-    ''' check early without raising PageNowValid, so the page keeps whatever validity it had before.
+    ''' check early and marks the page invalid.
     ''' </summary>
     Public Sub CheckControls()
         ' While skip is set, nothing is validated and page validity is left unchanged.
@@ -237,7 +237,8 @@ Partial Public Class decpg7_Separables
                 Button_Next.Enabled = True
             End If
         Catch ex As Exception
-
+            REvent(False)
+            Button_Next.Enabled = False
         End Try
     End Sub
 
