@@ -218,7 +218,7 @@ Public Class decpg2_Floor_Area
                 Dim decRepMult As Decimal
                 If Decimal.TryParse(strRepMult, decRepMult) Then
                     'Applies the multiplier, capping the result at the largest decimal value
-                    If dec > Decimal.MaxValue / decRepMult Then
+                    If Math.Abs(decRepMult) > 1 AndAlso dec > Decimal.MaxValue / decRepMult Then
                         _BenchmarksTUFA(BenchmarkIndex) = Decimal.MaxValue
                     Else
                         _BenchmarksTUFA(BenchmarkIndex) = dec * decRepMult
