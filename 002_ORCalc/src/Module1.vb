@@ -185,9 +185,8 @@ Module Module1
         Dim results As Integer = 0
         Try
 
-            ' A path starting with // searches from the document root, so the first Energy-Rating
-            ' anywhere in n's document is used, not only one below n.
-            Dim recordedStatus As XmlNode = n.SelectNodes("//This-Assessment/Energy-Rating")(0)
+            ' The paths start at n, so in a file with several reports only n's own values are read.
+            Dim recordedStatus As XmlNode = n.SelectNodes(".//This-Assessment/Energy-Rating")(0)
 
 
             'dont do anything for normals or ACSs
@@ -196,10 +195,10 @@ Module Module1
                 Dim d As Integer = CInt(recordedStatus.InnerText)
                 If d = 200 Then
                     'need to check if the usage values are approximately double the asset ratings when ignoring the differences in scopes in single decimal places
-                    Dim croppedTEUS As Decimal? = CDec(n.SelectSingleNode("//Typical-Electrical-Use").InnerText)
-                    Dim croppedTNUS As Decimal? = CDec(n.SelectSingleNode("//Typical-Thermal-Use").InnerText)
-                    Dim AREUS As Decimal? = CDec(n.SelectSingleNode("//Annual-Energy-Use-Electrical").InnerText)
-                    Dim ARNUS As Decimal? = CDec(n.SelectSingleNode("//Annual-Energy-Use-Fuel-Thermal").InnerText)
+                    Dim croppedTEUS As Decimal? = CDec(n.SelectSingleNode(".//Typical-Electrical-Use").InnerText)
+                    Dim croppedTNUS As Decimal? = CDec(n.SelectSingleNode(".//Typical-Thermal-Use").InnerText)
+                    Dim AREUS As Decimal? = CDec(n.SelectSingleNode(".//Annual-Energy-Use-Electrical").InnerText)
+                    Dim ARNUS As Decimal? = CDec(n.SelectSingleNode(".//Annual-Energy-Use-Fuel-Thermal").InnerText)
                     If croppedTEUS.HasValue And croppedTNUS.HasValue And AREUS.HasValue And ARNUS.HasValue Then
                         If CheckForDefaultDEC(croppedTEUS.Value, AREUS.Value) = True Then
                             If CheckForDefaultDEC(croppedTNUS.Value, ARNUS.Value) = True Then
@@ -210,9 +209,9 @@ Module Module1
 
                 ElseIf d = 0 Then
                     'check if reported 0 (ie not selected - and error condition = value nothing/nothing/nothing)
-                    Dim AREUS As Decimal? = CDec(n.SelectSingleNode("//Annual-Energy-Use-Electrical").InnerText)
-                    Dim ARNUS As Decimal? = CDec(n.SelectSingleNode("//Annual-Energy-Use-Fuel-Thermal").InnerText)
-                    Dim AR As Decimal? = CDec(n.SelectSingleNode("//Asset-Rating").InnerText)
+                    Dim AREUS As Decimal? = CDec(n.SelectSingleNode(".//Annual-Energy-Use-Electrical").InnerText)
+                    Dim ARNUS As Decimal? = CDec(n.SelectSingleNode(".//Annual-Energy-Use-Fuel-Thermal").InnerText)
+                    Dim AR As Decimal? = CDec(n.SelectSingleNode(".//Asset-Rating").InnerText)
                     If AREUS.HasValue = False Then AREUS = 0
                     If ARNUS.HasValue = False Then ARNUS = 0
                     If AREUS = 0 And ARNUS = 0 And AR.HasValue Then

@@ -155,7 +155,7 @@ Public Class decpg3_Previous_OR
                     Dim f As frmPastDec = New frmPastDec
                     f.txtOut.Text = "Previous 1 OR Additional Information:" & vbNewLine & vbNewLine
 
-                    f.txtOut.AppendText(AddTab(sArray(5)) & vbNewLine)
+                    If sArray(5) <> "0" Then f.txtOut.AppendText(AddTab(sArray(5)) & vbNewLine)
                     For i As Integer = 6 To sArray.Length - 1
                         f.txtOut.AppendText(AddTab(sArray(i)) & vbNewLine)
                     Next
@@ -377,7 +377,7 @@ Public Class decpg3_Previous_OR
             ' ok we have the report so get specified values
             Dim DECStatus As Integer = 0
             ' DEC Status
-            Dim decStatusNode As XmlNode = Report.SelectNodes("//Display-Certificate/DEC-Status", xmlNameSpaceMngr).Item(0)
+            Dim decStatusNode As XmlNode = Report.SelectNodes(".//Display-Certificate/DEC-Status", xmlNameSpaceMngr).Item(0)
             ' Files without a DEC-Status element have their status inferred from the report
             ' instead.
             If decStatusNode IsNot Nothing Then
@@ -391,27 +391,27 @@ Public Class decpg3_Previous_OR
             If DECStatus = 0 Or DECStatus = 1 Then
                 ' nominated Date
 
-                s(0) = Report.SelectNodes("//This-Assessment/Nominated-Date").Item(0).InnerText
+                s(0) = Report.SelectNodes(".//This-Assessment/Nominated-Date").Item(0).InnerText
 
                 ' Operational Rating
-                s(1) = Report.SelectNodes("//This-Assessment/Energy-Rating").Item(0).InnerText
+                s(1) = Report.SelectNodes(".//This-Assessment/Energy-Rating").Item(0).InnerText
                 ' Elec CO2 This Assessment 
-                If Report.SelectNodes("//This-Assessment/Electricity-CO2").Count > 0 Then
-                    s(2) = Report.SelectNodes("//This-Assessment/Electricity-CO2").Item(0).InnerText
+                If Report.SelectNodes(".//This-Assessment/Electricity-CO2").Count > 0 Then
+                    s(2) = Report.SelectNodes(".//This-Assessment/Electricity-CO2").Item(0).InnerText
                 Else
                     ' A missing CO2 element is stored as 0, not left blank, so the numeric check
                     ' in the caller passes and the field shows zero.
                     s(2) = 0
                 End If
                 ' Heating CO2 This Assessment 
-                If Report.SelectNodes("//This-Assessment/Heating-CO2").Count > 0 Then
-                    s(3) = Report.SelectNodes("//This-Assessment/Heating-CO2").Item(0).InnerText
+                If Report.SelectNodes(".//This-Assessment/Heating-CO2").Count > 0 Then
+                    s(3) = Report.SelectNodes(".//This-Assessment/Heating-CO2").Item(0).InnerText
                 Else
                     s(3) = 0
                 End If
                 ' Renewables CO2 This Assessment 
-                If Report.SelectNodes("//This-Assessment/Renewables-CO2").Count > 0 Then
-                    s(4) = Report.SelectNodes("//This-Assessment/Renewables-CO2").Item(0).InnerText
+                If Report.SelectNodes(".//This-Assessment/Renewables-CO2").Count > 0 Then
+                    s(4) = Report.SelectNodes(".//This-Assessment/Renewables-CO2").Item(0).InnerText
                 Else
                     s(4) = 0
                 End If
@@ -422,21 +422,21 @@ Public Class decpg3_Previous_OR
                     ' because only the year 1 caller sizes its array with slot 5.
                     If year1 Then
                         'Assessment Date
-                        If Report.SelectNodes("//OR-Assessment-Start-Date").Count > 0 And Report.SelectNodes("//OR-Assessment-End-Date").Count > 0 Then
-                            s(5) = "Assessment Period: " & Report.SelectNodes("//OR-Assessment-Start-Date").Item(0).InnerText & " - " & Report.SelectNodes("//OR-Assessment-End-Date").Item(0).InnerText
+                        If Report.SelectNodes(".//OR-Assessment-Start-Date").Count > 0 And Report.SelectNodes(".//OR-Assessment-End-Date").Count > 0 Then
+                            s(5) = "Assessment Period: " & Report.SelectNodes(".//OR-Assessment-Start-Date").Item(0).InnerText & " - " & Report.SelectNodes(".//OR-Assessment-End-Date").Item(0).InnerText
                         Else
                             s(5) = 0
                         End If
 
                         'Metered date ranges
-                        If Report.SelectNodes("//Start-Date").Count > 0 Then
-                            For i As Integer = 0 To Report.SelectNodes("//Start-Date").Count - 1
+                        If Report.SelectNodes(".//Start-Date").Count > 0 Then
+                            For i As Integer = 0 To Report.SelectNodes(".//Start-Date").Count - 1
                                 ' Each pass grows s by one slot. With the six-slot year 1 array,
                                 ' the first metered range lands in index 6.
                                 ReDim Preserve s(s.Length)
                                 ' Start-Date and End-Date nodes are paired by position, so the
                                 ' i-th start is shown with the i-th end.
-                                s(i + 6) = Report.SelectNodes("//Start-Date").Item(i).ParentNode.Name & " Measurement Period: " & Report.SelectNodes("//Start-Date").Item(i).InnerText & " - " & Report.SelectNodes("//End-Date").Item(i).InnerText
+                                s(i + 6) = Report.SelectNodes(".//Start-Date").Item(i).ParentNode.Name & " Measurement Period: " & Report.SelectNodes(".//Start-Date").Item(i).InnerText & " - " & Report.SelectNodes(".//End-Date").Item(i).InnerText
                             Next
                         End If
                     End If
@@ -483,7 +483,7 @@ Public Class decpg3_Previous_OR
                         TUFA = tmpTUFA + tmpTUFAStr
                     Next
                 Else
-                    For i As Integer = 1 To Math.Min(Report.SelectNodes("//Benchmark", xmlNameSpaceMngr).Count, 5)
+                    For i As Integer = 1 To Math.Min(Report.SelectNodes("./OR-Operational-Rating/OR-Benchmark-Data/*[starts-with(name(), 'Benchmark-')]", xmlNameSpaceMngr).Count, 5)
                         Dim tmpTUFA As Decimal = TUFA
                         Dim tmpTUFAStr As Nullable(Of Decimal) = XML_Functions.ChangeDec(prevAddress1, Report, xmlNameSpaceMngr, "./OR-Operational-Rating/OR-Benchmark-Data/Benchmark-" & i & "/TUFA", 0)
                         TUFA = tmpTUFA + tmpTUFAStr
