@@ -190,8 +190,8 @@ Public Class decpg5_Electric_Heating
                 Button_Next.Enabled = False
                 Label11.ForeColor = System.Drawing.Color.Red
                 If Not IsNumeric(tmp.TextBoxText) Then Label11.Text = "Ensure energy consumption is a number."
-                If Not IsDate(CDate(tmp.MaskedTextBox1Text)) Then Label11.Text = "Ensure start date is a valid date."
-                If Not IsDate(CDate(tmp.MaskedTextBox2Text)) Then Label11.Text = "Ensure end date is a valid date."
+                If Not IsDate(tmp.MaskedTextBox1Text) Then Label11.Text = "Ensure start date is a valid date."
+                If Not IsDate(tmp.MaskedTextBox2Text) Then Label11.Text = "Ensure end date is a valid date."
             End If
 
         Catch ex As Exception
@@ -239,10 +239,10 @@ Public Class decpg5_Electric_Heating
             If ActiveFile.Sp4Consumption(0) > 0 Then BuildingSup = BuildingSup + ActiveFile.Year_Energy(CStr(ActiveFile.Sp4Consumption(0).Value), CStr(ActiveFile.Sp4StartDate(0).Value), CStr(ActiveFile.Sp4EndDate(0).Value))
             If ActiveFile.Sp5Consumption(0) > 0 Then BuildingSup = BuildingSup + ActiveFile.Year_Energy(CStr(ActiveFile.Sp5Consumption(0).Value), CStr(ActiveFile.Sp5StartDate(0).Value), CStr(ActiveFile.Sp5EndDate(0).Value))
 
-            ' A positive sum of sub-meter annual energy above the total also marks the page
-            ' complete, whatever the heating comparison above decided.
+            ' A positive sum of sub-meter annual energy above the total marks the page
+            ' incomplete, whatever the heating comparison above decided.
             If BuildingSup > TotalElec Then
-                OK = True
+                OK = False
             End If
         End If
 
@@ -337,8 +337,8 @@ Public Class decpg5_Electric_Heating
         End If
 
         If ActiveFile.FuelConsumption(0).HasValue Then FuelDataEntry1.TextBoxText = ActiveFile.FuelConsumption(0).Value
-        FuelDataEntry1.MaskedTextBox1Text = ActiveFile.FuelStartDate(0).Value
-        FuelDataEntry1.MaskedTextBox2Text = ActiveFile.FuelEndDate(0).Value
+        If ActiveFile.FuelStartDate(0).HasValue Then FuelDataEntry1.MaskedTextBox1Text = ActiveFile.FuelStartDate(0).Value
+        If ActiveFile.FuelEndDate(0).HasValue Then FuelDataEntry1.MaskedTextBox2Text = ActiveFile.FuelEndDate(0).Value
         FuelDataEntry1.ComboBox1.SelectedIndex = ActiveFile.FuelEstimate(0)
 
         ' When heating is not separately measured, the stored heating value is ignored and
