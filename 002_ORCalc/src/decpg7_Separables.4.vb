@@ -383,11 +383,10 @@ Partial Public Class decpg7_Separables
                     EnabledTabs -= 1
                     GroupBox10.Enabled = False
             End Select
-            ' Yes adds one to EnabledTabs and No subtracts one on every change, so this test holds
-            ' only when the running total equals minus the tab count. With five tab pages and a
-            ' start of 0, five No selections reach -5 and re-enable Next. A Yes then a No on the
-            ' same box nets 0 and leaves Next as it was.
-            If EnabledTabs = 0 - TabControl1.TabPages.Count Then
+            ' Yes adds one to EnabledTabs and No subtracts one on every change. This test reads the
+            ' five boxes directly and re-enables Next only when none of them is set to Yes, so no
+            ' area still needs data.
+            If Not Array.Exists({ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5}, Function(x) x.SelectedItem = "Yes") Then
                 REvent(True)
                 Button_Next.Enabled = True
             End If

@@ -20,7 +20,7 @@ Partial Public Class decpg7_Separables
         skip = True
         ActiveFile.Bmark_Count()
         If Not ActiveFile.OtherName Is Nothing Then Label4.Text = ActiveFile.OtherName
-        ' The unused tabs go first, since a No counts towards Next against the tabs left.
+        ' Tabs for benchmarks the file does not have are removed.
         For b As Integer = ActiveFile.Benchmark_count To 4
             TabControl1.TabPages.Remove(Tabs(b))
         Next
