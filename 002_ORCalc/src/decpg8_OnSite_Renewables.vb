@@ -119,6 +119,7 @@ Public Class decpg8_OnSite_Renewables
         ' With no entries the page may move on, and the totals below show zero.
         If FlowLayoutPanel1.Controls.Count = 0 Then
             Button_Next.Enabled = True
+            REvent(True)
             Label_OSR_Name.Visible = False        'labels measured OSR
             Label_OSR_Energy.Visible = False      'labels measured OSR
             Label_OSR_StartDate.Visible = False   'labels measured OSR
