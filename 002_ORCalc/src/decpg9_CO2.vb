@@ -108,7 +108,7 @@ Public Class decpg9_CO2
     End Sub
 
     Sub CheckBoxes(ByVal enable As Boolean)
-        If enable = False Then
+        If enable = False Or (haveOther = True And TextBox_CO2factor_Other.Text = "") Or (haveDH = True And TextBox_CO2factor_DistrictHeating.Text = "") Or (haveDC = True And TextBox_CO2factor_DistrictCooling.Text = "") Then
             Button_Next.Enabled = False
             REvent(False)
         Else
