@@ -22,6 +22,7 @@ Public Class frmNoConnection
             ' certificate number and {1} calculation tool.
             If objURLList.Count = 1 Then strWebPageURL = String.Format(objURLList.Item(0).SelectSingleNode("SetupURL").InnerText.Trim, ActiveFile.CertificateNumber, ActiveFile.SV.CalculationTool)
         Catch ex As Exception
+            MsgBox("The web page settings could not be read: " & ex.Message, MsgBoxStyle.Exclamation, "Error")
         Finally
             objSettingsXMLDoc = Nothing
         End Try
@@ -49,6 +50,7 @@ Public Class frmNoConnection
         End If
         objOFD.Filter = "REA File (*.rea)|*.rea"
         If objOFD.ShowDialog = Windows.Forms.DialogResult.OK Then ReaFilePath = objOFD.FileName
+        objOFD.Dispose()
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
