@@ -74,6 +74,18 @@ Public Class ARPageTests
             Assert.Equal("R001", f.LowCode(0))
             Assert.Null(f.LowRecs(1))
         End Using
+
+        ' A chosen row dragged within its list takes its carbon impact with it, the last row too.
+        f.LowRecs = {"Fit thermostatic radiator valves.", "Service the boiler and check its controls."}
+        f.LowCode = {"R001", "R004"}
+        f.LowImpact = {"LOW", "HIGH"}
+        Using page As New ARSelect1
+            page.Show()
+            page.Drop(page.lbShortUser, page.lbShortUser, 1, 0)
+            page.DataUpload()
+            Assert.Equal({"R004", "R001"}, f.LowCode.Take(2))
+            Assert.Equal({"HIGH", "LOW"}, f.LowImpact)
+        End Using
     End Sub
 
     <Fact>

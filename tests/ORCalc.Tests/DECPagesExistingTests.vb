@@ -170,6 +170,12 @@ Public Class DECPagesExistingTests
         Using page = Shown(Of decpg5_Electric_Heating)()
             Assert.Equal(0, page.ComboBox_Electric_Heating_Metered.SelectedIndex)
             Assert.Equal("20000", page.FuelDataEntry2.TextBoxText)
+            Assert.True(page.Button_Next.Enabled)
+        End Using
+        ' A special use metering more electricity than the building's total holds the page.
+        f.Sp1Consumption(0) = 60000 : f.Sp1StartDate(0) = #4/1/2023# : f.Sp1EndDate(0) = #3/31/2024#
+        Using page = Shown(Of decpg5_Electric_Heating)()
+            Assert.False(page.Button_Next.Enabled)
         End Using
     End Sub
 
@@ -205,6 +211,12 @@ Public Class DECPagesExistingTests
         Assert.True(f.p_SepConsumption)
         Using page = Shown(Of decpg7_Separables)()
             Assert.Equal({"1,860.68", "7,300.00"}, {page.TextBox_Separable_1.Text, page.TextBox_Separable_2.Text})
+        End Using
+        ' With no readings left, No for the area that was Yes frees Next.
+        f.Sp1Consumption(0) = Nothing : f.Sp1Consumption(1) = Nothing
+        Using page = Shown(Of decpg7_Separables)()
+            page.ComboBox1.SelectedItem = "No"
+            Assert.True(page.Button_Next.Enabled)
         End Using
     End Sub
 
@@ -248,11 +260,14 @@ Public Class DECPagesExistingTests
     Public Sub CO2PageTakesMissingFactorsAndShowsTheCO2()
         Dim f = DecFile("Smokeless Fuel")
         f.FuelConsumption(10) = 5000 : f.FuelStartDate(10) = #4/1/2023# : f.FuelEndDate(10) = #3/31/2024#
+        f.FuelConsumption(11) = 1000 : f.FuelStartDate(11) = #4/1/2023# : f.FuelEndDate(11) = #3/31/2024#
         f.OSRName = {"Solar thermal"} : f.OSRType = New Integer?() {1} : f.OSRGeneration = New Decimal?() {800}
         f.OSRStartDate = New Date?() {#4/1/2023#} : f.OSREndDate = New Date?() {#3/31/2024#}
         Using page = Shown(Of decpg9_CO2)()
             Assert.False(page.Button_Next.Enabled)
             Assert.False(page.TextBox_CO2factor_Other.Enabled)
+            page.TextBox_CO2factor_DistrictCooling.Text = "0.1"
+            Assert.False(page.Button_Next.Enabled)
             page.TextBox_CO2factor_DistrictHeating.Text = "0.2"
             Assert.True(page.Button_Next.Enabled)
             Assert.Equal({"1.00", "0.35"}, {page.TextBox_DistrictHeating_CO2.Text, page.TextBox_SmokelessFuel_CO2_D.Text})

@@ -91,6 +91,12 @@ Public Class InitialTests
     Public Sub BadPostcodeAndIncompleteInsuranceHoldThePage()
         Dim f = CompleteFile()
         f.Address(5) = "ZZ1 1ZZ"
+        ' Without a DEC the trading details are checked as well, and do not make up for the postcode.
+        f.DECCheck = False
+        f.TradingName = "Co" : f.TradingAddress = "1 Road" : f.AccreditationSchemeName = "Scheme"
+        f.CheckForData(Nothing, True)
+        Assert.False(f.p_InitialInfo)
+        f.DECCheck = True
         Page = Shown(Of Initial)()
         Dim p = Page
         Assert.False(p.Button_Next.Enabled)
