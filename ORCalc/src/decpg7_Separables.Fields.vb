@@ -4,7 +4,6 @@ Partial Public Class decpg7_Separables
     'Required by the Windows Form Designer
 
     Dim m_PageValid As Boolean = False
-    Dim EnabledTabs As Integer = 0
     Dim CompleteFDataE As Integer = 0
     Dim NumberFDataE As Integer = 0
     ''' <summary>

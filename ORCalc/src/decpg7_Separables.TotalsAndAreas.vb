@@ -289,7 +289,6 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
                 Case "ComboBox2"
                     TextBox_B2_SeparableArea.Enabled = True
                     If Not skip Then REvent(False)
@@ -299,7 +298,6 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
                 Case "ComboBox3"
                     TextBox_B3_SeparableArea.Enabled = True
                     If Not skip Then REvent(False)
@@ -309,7 +307,6 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
                 Case "ComboBox4"
                     TextBox_B4_SeparableArea.Enabled = True
                     If Not skip Then REvent(False)
@@ -319,7 +316,6 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
                 Case "ComboBox5"
                     TextBox_B5_SeparableArea.Enabled = True
                     If Not skip Then REvent(False)
@@ -329,7 +325,6 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
             End Select
         Else ' has selected no
             Select Case CB.Name
@@ -343,7 +338,6 @@ Partial Public Class decpg7_Separables
                     For Each ctl As Control In GroupBox1.Controls
                         If TypeOf ctl Is CustContLib.FuelDataEntry Then ResetFDataE(CType(ctl, FuelDataEntry))
                     Next
-                    EnabledTabs -= 1
                     GroupBox2.Enabled = False
 
                 Case "ComboBox2"
@@ -353,7 +347,6 @@ Partial Public Class decpg7_Separables
                     For Each ctl As Control In GroupBox3.Controls
                         If TypeOf ctl Is CustContLib.FuelDataEntry Then ResetFDataE(CType(ctl, FuelDataEntry))
                     Next
-                    EnabledTabs -= 1
                     GroupBox4.Enabled = False
                 Case "ComboBox3"
                     TextBox_B3_SeparableArea.Enabled = False
@@ -362,7 +355,6 @@ Partial Public Class decpg7_Separables
                     For Each ctl As Control In GroupBox5.Controls
                         If TypeOf ctl Is CustContLib.FuelDataEntry Then ResetFDataE(CType(ctl, FuelDataEntry))
                     Next
-                    EnabledTabs -= 1
                     GroupBox6.Enabled = False
                 Case "ComboBox4"
                     TextBox_B4_SeparableArea.Enabled = False
@@ -371,7 +363,6 @@ Partial Public Class decpg7_Separables
                     For Each ctl As Control In GroupBox7.Controls
                         If TypeOf ctl Is CustContLib.FuelDataEntry Then ResetFDataE(CType(ctl, FuelDataEntry))
                     Next
-                    EnabledTabs -= 1
                     GroupBox8.Enabled = False
                 Case "ComboBox5"
                     TextBox_B5_SeparableArea.Enabled = False
@@ -380,12 +371,10 @@ Partial Public Class decpg7_Separables
                     For Each ctl As Control In GroupBox9.Controls
                         If TypeOf ctl Is CustContLib.FuelDataEntry Then ResetFDataE(CType(ctl, FuelDataEntry))
                     Next
-                    EnabledTabs -= 1
                     GroupBox10.Enabled = False
             End Select
-            ' Yes adds one to EnabledTabs and No subtracts one on every change. This test reads the
-            ' five boxes directly and re-enables Next only when none of them is set to Yes, so no
-            ' area still needs data.
+            ' Next is re-enabled only when none of the five boxes is set to Yes, so no area still
+            ' needs data.
             If Not Array.Exists({ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5}, Function(x) x.SelectedItem = "Yes") Then
                 REvent(True)
                 Button_Next.Enabled = True
