@@ -326,7 +326,7 @@ Class Outputter
                 RenameFileAndViewPDF(TheOutputFile2, "Save Recommendation Report", "Draft Recommendation Report.pdf", "PDF File|*.pdf", TheReturnOutputType, ProcessFileCollection)
             End If
 
-            If System.IO.File.Exists(strTechTableOutput) Then RenameFileAndViewPDF(strTechTableOutput, "Save Technical Table", "Technical Table.pdf", "PDF File|*.pdf", TheReturnOutputType, ProcessFileCollection)
+            RenameFileAndViewPDF(strTechTableOutput, "Save Technical Table", "Technical Table.pdf", "PDF File|*.pdf", TheReturnOutputType, ProcessFileCollection)
 
             'View files
             Try
@@ -410,8 +410,8 @@ Class Outputter
     ''' <remarks>Works by passing saved filename to a collection for return to calling method which determines what to do with the files.</remarks>
     Private Sub RenameFileAndViewPDF(ByVal ExistingFileName As String, ByVal strSaveTitle As String, ByVal strSaveName As String, ByVal SaveFilter As String, ByVal iOutputType As ReturnTypes, ByVal colFilesToProcess As Collection)
 
-        'Only process if passed filename is not empty
-        If ExistingFileName <> "" Then
+        'Only process if the passed file was written; an empty name or a file the generator did not write is skipped
+        If System.IO.File.Exists(ExistingFileName) Then
             'Post process untill file saved/output cancelled
             'Create draft name and filter
 
