@@ -127,28 +127,28 @@ Partial Class ORCFile
     Private Sub Calc_A_OSR_365(ByVal i As Integer, ByVal TempFactors As ListFuelData)
         Dim t As Decimal = 0
         t = Year_Energy(OSRGeneration(i), OSRStartDate(i), OSREndDate(i))
-        ' This permanently rewrites the stored type from gas (3) to main heating fuel (1). So type
-        ' 3 stays gas only while MainHeatingFuel is "Electricity", and later calls see the changed
-        ' type.
-        If OSRType(i) = 3 AndAlso MainHeatingFuel <> "Electricity" Then
+        ' Type 3 counts as gas only while MainHeatingFuel is "Electricity", and as main heating fuel
+        ' (1) otherwise. The stored type is kept, so a later change of fuel prices it again.
+        Dim osrT As Integer? = OSRType(i)
+        If osrT = 3 AndAlso MainHeatingFuel <> "Electricity" Then
             'choose between mainheating and gas
-            OSRType(i) = 1
+            osrT = 1
         End If
-        If OSRType(i) = 0 Then 'electrical
+        If osrT = 0 Then 'electrical
             'Calc one correct
             TEOSR += t
             TECO2OSR += t * TempFactors.FindValuefromName("Electricity")
-        ElseIf OSRType(i) = 1 Then  'thermal (main heating fuel)
+        ElseIf osrT = 1 Then  'thermal (main heating fuel)
             'Calc one correct
             THOSR += t
             ' Dividing by 80/100 scales heat up to the fuel it displaces. For example, 80 units of
             ' heat count as 100 units of fuel before the factor is applied.
             TH_MHF_CO2OSR += t / (80 / 100) * TempFactors.FindValuefromName(MainHeatingFuel)
-        ElseIf OSRType(i) = 3 Then 'thermal (gas)
+        ElseIf osrT = 3 Then 'thermal (gas)
             'calc one correct
             THOSR += t
             TH_Gas_CO2OSR += t / (80 / 100) * TempFactors.FindValuefromName("Natural Gas")
-        ElseIf OSRType(i) = 2 Then  'cooling
+        ElseIf osrT = 2 Then  'cooling
             'calc one correct
             TCOSR += t
             ' Dividing by 225/100 turns cooling output into electricity. For example, 225 units of

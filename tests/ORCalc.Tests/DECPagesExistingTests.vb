@@ -280,5 +280,10 @@ Public Class DECPagesExistingTests
             Assert.Equal("0.2", page.TextBox_CO2factor_DistrictHeating.Text)
             Assert.True(page.Button_Next.Enabled)
         End Using
+        ' A heat pump (type 3) counts as the main heating fuel here, and keeps its type for a later
+        ' change to electric heating.
+        f.OSRType(0) = 3
+        Shown(Of decpg9_CO2)().Dispose()
+        Assert.Equal(New Integer?() {3}, f.OSRType)
     End Sub
 End Class
